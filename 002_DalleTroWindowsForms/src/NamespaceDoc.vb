@@ -1,0 +1,5 @@
+''' <summary>
+''' Namespace doc class.
+''' </summary>
+Friend Class NamespaceDoc
+End Class
