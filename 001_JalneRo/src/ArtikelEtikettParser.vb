@@ -14,7 +14,7 @@ Public Class ArtikelEtikettParser
             Dim parts() As String = Code.Split("|"c)
             If parts.Length < 4 Then
                 If Not SilentMode Then
-                    DialogBox.Show(ML.GetTxt("Errors", "ArtikelEtIncorrect"), DialogBox.Styles.Style1, ML.GetTxt("Errors", "Caption"))
+                    DialogBox.Show(ML.GetTxt("Errors", "ArtikelEtIncorrect"), DialogBox.Styles.Err, ML.GetTxt("Errors", "Caption"))
                     Logger.Log(LogType.Error, Process, String.Format("{0} [Code={1}]", ML.GetTxt("Errors", "ArtikelEtIncorrect"), Code))
                 End If
                 ' Nothing, not an empty dictionary, signals a bad label. In silent mode nothing is
@@ -33,7 +33,7 @@ Public Class ArtikelEtikettParser
         Catch ex As Exception
             ' A Nothing Code fails in Split and ends up here, handled like a short label.
             If Not SilentMode Then
-                DialogBox.Show(ML.GetTxt("Errors", "ArtikelEtIncorrect"), DialogBox.Styles.Style1, ML.GetTxt("Errors", "Caption"))
+                DialogBox.Show(ML.GetTxt("Errors", "ArtikelEtIncorrect"), DialogBox.Styles.Err, ML.GetTxt("Errors", "Caption"))
                 Logger.Log(LogType.Error, Process, String.Format("{0} [Code={1}]", ML.GetTxt("Errors", "ArtikelEtIncorrect"), Code))
             End If
             Return Nothing

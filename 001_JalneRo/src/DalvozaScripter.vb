@@ -96,7 +96,7 @@ Friend Class DalvozaScripter
             If Not ServerWatcher.ServerConnected Then
                 If ErrorSensitive Then
                     System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
-                    dlgresult = DialogBox.Show(ML.GetTxt("Scripter", "ConSerErr"), DialogBox.BtnCombination.BtnOKCancel, DalleTro.Windows.Forms.Icons.Error, Sounds.Error, ML.GetTxt("Errors", "Caption"))
+                    dlgresult = DialogBox.Show(ML.GetTxt("Scripter", "ConSerErr"), DialogBox.BtnCombination.RetryCancel, DalleTro.Windows.Forms.Icons.Critical, Sounds.Err, ML.GetTxt("Errors", "Caption"))
                     ' Only a Retry result repeats the call, and any other answer gives up with
                     ' "ERROR".
                     If dlgresult = DialogResult.Retry Then
@@ -138,12 +138,12 @@ Friend Class DalvozaScripter
                 End SyncLock
             Catch ex As Exception
                 If ErrorSensitive Then pText.Text(-1) = ML.GetTxt("Errors", "Caption")
-                If ErrorSensitive Then pText.Icon(3) = IconStorage.GetIcon(Icons.keychange, 16)
+                If ErrorSensitive Then pText.Icon(3) = IconStorage.GetIcon(Icons.Critical, 16)
                 bRebuild = True
 
                 If ErrorSensitive Then
                     System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
-                    dlgresult = DialogBox.Show(ML.GetTxt("Scripter", "KomErr"), DialogBox.BtnCombination.BtnOKCancel, DalleTro.Windows.Forms.Icons.Error, Sounds.Error, ML.GetTxt("Errors", "Caption"))
+                    dlgresult = DialogBox.Show(ML.GetTxt("Scripter", "KomErr"), DialogBox.BtnCombination.RetryCancel, DalleTro.Windows.Forms.Icons.Critical, Sounds.Err, ML.GetTxt("Errors", "Caption"))
                     If dlgresult = DialogResult.Retry Then
                         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
                         IsRunning = False
@@ -166,10 +166,10 @@ Friend Class DalvozaScripter
                 ' A Nothing reply is treated like a malformed one: an error dialog with retry,
                 ' otherwise "ERROR".
                 If ErrorSensitive Then pText.Text(-1) = ML.GetTxt("Errors", "Caption")
-                If ErrorSensitive Then pText.Icon(3) = IconStorage.GetIcon(Icons.keychange, 16)
+                If ErrorSensitive Then pText.Icon(3) = IconStorage.GetIcon(Icons.Critical, 16)
                 If ErrorSensitive Then
                     System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
-                    dlgresult = DialogBox.Show(ML.GetTxt("Scripter", "Err"), DialogBox.BtnCombination.BtnOKCancel, DalleTro.Windows.Forms.Icons.Error, Sounds.Error, ML.GetTxt("Errors", "Caption"))
+                    dlgresult = DialogBox.Show(ML.GetTxt("Scripter", "Err"), DialogBox.BtnCombination.RetryCancel, DalleTro.Windows.Forms.Icons.Critical, Sounds.Err, ML.GetTxt("Errors", "Caption"))
                     If dlgresult = DialogResult.Retry Then
                         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
                         IsRunning = False
@@ -194,10 +194,10 @@ Friend Class DalvozaScripter
                 Parts = tmp.Split("|")
                 If Parts.GetUpperBound(0) < 1 Then
                     If ErrorSensitive Then pText.Text(-1) = ML.GetTxt("Errors", "Caption")
-                    If ErrorSensitive Then pText.Icon(3) = IconStorage.GetIcon(Icons.keychange, 16)
+                    If ErrorSensitive Then pText.Icon(3) = IconStorage.GetIcon(Icons.Critical, 16)
                     If ErrorSensitive Then
                         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
-                        dlgresult = DialogBox.Show(ML.GetTxt("Scripter", "Err"), DialogBox.BtnCombination.BtnOKCancel, DalleTro.Windows.Forms.Icons.Error, Sounds.Error, ML.GetTxt("Errors", "Caption"))
+                        dlgresult = DialogBox.Show(ML.GetTxt("Scripter", "Err"), DialogBox.BtnCombination.RetryCancel, DalleTro.Windows.Forms.Icons.Critical, Sounds.Err, ML.GetTxt("Errors", "Caption"))
                         If dlgresult = DialogResult.Retry Then
                             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
                             IsRunning = False
@@ -222,7 +222,7 @@ Friend Class DalvozaScripter
                 ' Every other code offers a retry.
                 If Parts(0) <> "" Then
                     If ErrorSensitive Then pText.Text(-1) = ML.GetTxt("Errors", "Caption")
-                    If ErrorSensitive Then pText.Icon(3) = IconStorage.GetIcon(Icons.keychange, 16)
+                    If ErrorSensitive Then pText.Icon(3) = IconStorage.GetIcon(Icons.Critical, 16)
                     Select Case Parts(0)
                         Case "4711"
                             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
@@ -230,9 +230,9 @@ Friend Class DalvozaScripter
                             ' and anything else is shown as literal text.
                             arrLines = Parts(1).Split("^")
                             If arrLines.Length = 3 Then
-                                DialogBox.Show(ML.GetTxt(arrLines(0), arrLines(1), arrLines(2)), DialogBox.Styles.Style2, ML.GetTxt("Scripter", "NotFound"))
+                                DialogBox.Show(ML.GetTxt(arrLines(0), arrLines(1), arrLines(2)), DialogBox.Styles.Err, ML.GetTxt("Scripter", "NotFound"))
                             Else
-                                DialogBox.Show(Parts(1), DialogBox.Styles.Style2, ML.GetTxt("Scripter", "NotFound"))
+                                DialogBox.Show(Parts(1), DialogBox.Styles.Err, ML.GetTxt("Scripter", "NotFound"))
                             End If
 
                             If ErrorSensitive Then System.Windows.Forms.Cursor.Current = currentCursor
@@ -241,9 +241,9 @@ Friend Class DalvozaScripter
                             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
                             arrLines = Parts(1).Split("^")
                             If arrLines.Length = 3 Then
-                                DialogBox.Show(ML.GetTxt(arrLines(0), arrLines(1), arrLines(2)), DialogBox.Styles.Style2, ML.GetTxt("Scripter", "NotFound"))
+                                DialogBox.Show(ML.GetTxt(arrLines(0), arrLines(1), arrLines(2)), DialogBox.Styles.Warning, ML.GetTxt("Scripter", "NotFound"))
                             Else
-                                DialogBox.Show(Parts(1), DialogBox.Styles.Style2, ML.GetTxt("Warnings", "Caption"))
+                                DialogBox.Show(Parts(1), DialogBox.Styles.Warning, ML.GetTxt("Warnings", "Caption"))
                             End If
 
                             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
@@ -256,9 +256,9 @@ Friend Class DalvozaScripter
 
                                 arrLines = Parts(1).Split("^")
                                 If arrLines.Length = 3 Then
-                                    dlgresult = DialogBox.Show(ML.GetTxt(arrLines(0), arrLines(1), arrLines(2)), DialogBox.BtnCombination.BtnOKCancel, DalleTro.Windows.Forms.Icons.Error, Sounds.Error, Parts(0), tmpI)
+                                    dlgresult = DialogBox.Show(ML.GetTxt(arrLines(0), arrLines(1), arrLines(2)), DialogBox.BtnCombination.RetryCancel, DalleTro.Windows.Forms.Icons.Critical, Sounds.Err, Parts(0), tmpI)
                                 Else
-                                    dlgresult = DialogBox.Show(Parts(1), DialogBox.BtnCombination.BtnOKCancel, DalleTro.Windows.Forms.Icons.Error, Sounds.Error, Parts(0), tmpI)
+                                    dlgresult = DialogBox.Show(Parts(1), DialogBox.BtnCombination.RetryCancel, DalleTro.Windows.Forms.Icons.Critical, Sounds.Err, Parts(0), tmpI)
                                 End If
 
                                 If dlgresult = DialogResult.Retry Then
@@ -301,7 +301,7 @@ Friend Class DalvozaScripter
 
         ' This is reached only on success, including the 4713 warning case.
         If ErrorSensitive Then pText.Text(-1) = ML.GetTxt("Scripter", "Done")
-        If ErrorSensitive Then pText.Icon(3) = IconStorage.GetIcon(Icons.ok, 16)
+        If ErrorSensitive Then pText.Icon(3) = IconStorage.GetIcon(Icons.Done, 16)
 
 
         Return tmp

@@ -90,7 +90,7 @@ Friend Class MAIN
 
     ' Variablen
     Private Shared sAppPath As String = _
-    System.IO.Path.GetDirectoryName([Assembly].GetExecutingAssembly().GetName.CodeBase) & "\"
+    System.IO.Path.GetDirectoryName([Assembly].GetExecutingAssembly().Location) & "\"
     Private Shared sUserName As String = "Administrator"
     Private Shared sUserID As String = "admin"
     Private Shared iMinimalSignal As Integer = -100
@@ -305,7 +305,7 @@ Friend Class MAIN
     ''' </summary>
     Friend Shared Function ConvertCSV(ByVal CsvData As String, Optional ByRef Table As DataTable = Nothing) As DataTable
         pText.Text(-1) = ML.GetTxt("CSV", "Load", "")
-        pText.Icon(-1) = IconStorage.GetIcon(Icons.Accept, 16)
+        pText.Icon(-1) = IconStorage.GetIcon(Icons.Done, 16)
         ' Aktuellen Cursor sichern (falls später doch mal modaler Dialog) und durch Waitcursor ersetzen
         Dim oldCursor As Cursor = Cursor.Current
         Cursor.Current = Cursors.WaitCursor
@@ -480,8 +480,8 @@ Friend Class MAIN
 
         ' The loader folder sits next to the program folder. Example: a program in \Program
         ' Files\App looks in \Program Files\BrasaVio\.
-        Dim path As String = System.IO.Path.GetDirectoryName([Assembly].GetExecutingAssembly().GetName.CodeBase)
-        path = path.Substring(0, path.LastIndexOf("\"c)) & "\BrasaVio\"
+        Dim path As String = System.IO.Path.GetDirectoryName([Assembly].GetExecutingAssembly().Location)
+        path = path.Substring(0, path.LastIndexOf(System.IO.Path.DirectorySeparatorChar)) & "\BrasaVio\"
 
         ' Aktuelle Version auslesen
         Dim loaderCfg As Configer
@@ -649,9 +649,9 @@ Friend Class MAIN
     End Sub
     Private Shared Sub InitializeStatus()
         ' Panels erstellen
-        pText = New StatusPanel(StatusPanelType.Status, "Text")
-        pConnected = New StatusPanel(StatusPanelType.Connected, "Connected")
-        pSignal = New StatusPanel(StatusPanelType.Connected, "Signal")
+        pText = New StatusPanel(StatusPanelType.TextAndIcon, "Text")
+        pConnected = New StatusPanel(StatusPanelType.Icon, "Connected")
+        pSignal = New StatusPanel(StatusPanelType.Icon, "Signal")
 
         With pText
             .Width = 100
@@ -987,6 +987,7 @@ Friend Class MAIN
         ML.alForms.Clear()
 
         ML.AddForm(frmMenu, False)
+        ML.AddForm(frmStandort, False)
 
         ' BS's
         ' WE

@@ -1,5 +1,5 @@
 Imports System.Runtime.InteropServices
-Public Class ProcessInfo
+<StructLayout(LayoutKind.Sequential)> Public Class ProcessInfo
     Public hProcess As IntPtr
     Public hThread As IntPtr
     Public ProcessId As Integer

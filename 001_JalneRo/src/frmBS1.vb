@@ -145,12 +145,12 @@ Public Class frmBS1
         If Reply = "ERROR" Then
             Return False
         ElseIf Reply = "NOK1" Then
-            DialogBox.Show(ML.GetTxt("Errors", "BS1BeNrNotFound", ""), DialogBox.Styles.OK, ML.GetTxt("Errors", "Caption", ""), 0, Nothing)
+            DialogBox.Show(ML.GetTxt("Errors", "BS1BeNrNotFound", ""), DialogBox.Styles.Err, ML.GetTxt("Errors", "Caption", ""), 0, Nothing)
             MAIN.Logger.Log(LogType.Error, ProcessId.EL, String.Format("{0} [BestellNr={1}, Lieferschein={2}]", ML.GetTxt("Errors", "BS1BeNrNotFound", ""), txtBestNr1.Text & "/" & txtBestNr2.Text, txtLiefNr.Text))
             txtBestNr1.Focus()
             Return False
         ElseIf Reply = "NOK2" Then
-            DialogBox.Show(ML.GetTxt("Errors", "BS1BeStatus", ""), DialogBox.Styles.OK, ML.GetTxt("Errors", "Caption", ""), 0, Nothing)
+            DialogBox.Show(ML.GetTxt("Errors", "BS1BeStatus", ""), DialogBox.Styles.Err, ML.GetTxt("Errors", "Caption", ""), 0, Nothing)
             MAIN.Logger.Log(LogType.Error, ProcessId.EL, String.Format("{0} [BestellNr={1}, Lieferschein={2}]", ML.GetTxt("Errors", "BS1BeStatus", ""), txtBestNr1.Text & "/" & txtBestNr2.Text, txtLiefNr.Text))
             txtBestNr1.Focus()
             Return False
@@ -162,7 +162,7 @@ Public Class frmBS1
             ' A good reply is exactly two CSV blocks joined by "|": the header first, then the
             ' lines. Any other count is rejected before the tables are touched.
             If replys.Length <> 2 Then
-                DialogBox.Show(ML.GetTxt("Errors", "BadScriptReply", ""), DialogBox.Styles.OK, ML.GetTxt("Errors", "Caption", ""), 0, Nothing)
+                DialogBox.Show(ML.GetTxt("Errors", "BadScriptReply", ""), DialogBox.Styles.Err, ML.GetTxt("Errors", "Caption", ""), 0, Nothing)
                 Return False
             End If
 

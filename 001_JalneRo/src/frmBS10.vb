@@ -138,7 +138,7 @@ Public Class frmBS10
 
       DialogBox.Show( _
           ML.GetTxt("Errors", "BS10ArtNotFound", ""), _
-          DialogBox.Styles.Critical, _
+          DialogBox.Styles.Err, _
           ML.GetTxt("Errors", "Caption", ""), 0, Nothing)
 
       ' Show error in log file

@@ -128,7 +128,7 @@ Public Class frmBS14
         ' Only the bin length is checked (8 or 10 characters); the location only has to be
         ' non-empty to enable saving.
         If txtZLP.Text.Length <> 8 And txtZLP.Text.Length <> 10 Then
-            DialogBox.Show(ML.GetTxt("Errors", "BS3LPError", ""), DialogBox.Styles.STY_OK, ML.GetTxt("Errors", "Caption", ""), 0, Nothing)
+            DialogBox.Show(ML.GetTxt("Errors", "BS3LPError", ""), DialogBox.Styles.Err, ML.GetTxt("Errors", "Caption", ""), 0, Nothing)
             MAIN.Logger.Log(LogType.Error, ProcessId.UL, String.Format("{0} [LP={1}]", ML.GetTxt("Errors", "BS3LPError", ""), txtZLP.Text))
             txtZLP.Focus()
             txtZLP.SelectAll()

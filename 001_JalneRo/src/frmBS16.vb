@@ -68,14 +68,14 @@ Public Class frmBS16
             ' Exactly one matching position is required. With none or several, the text is
             ' selected so the next scan replaces it.
             If posrow.Length = 0 Then 'not in list
-                DialogBox.Show(ML.GetTxt("Errors", "BS16ArtNotFound", ""), DialogBox.Styles.W1_Ok, ML.GetTxt("Errors", "Caption", ""), 0, Nothing)
+                DialogBox.Show(ML.GetTxt("Errors", "BS16ArtNotFound", ""), DialogBox.Styles.Err, ML.GetTxt("Errors", "Caption", ""), 0, Nothing)
                 MAIN.Logger.Log(LogType.Error, ProcessId.KO, _
                                String.Format("{0} [ArtNr={1}]", ML.GetTxt("Errors", "BS16ArtNotFound", ""), ArtNr))
                 txtArtNr.SelectAll()
                 txtArtNr.Focus()
                 Return
             ElseIf posrow.Length > 1 Then
-                DialogBox.Show(ML.GetTxt("Errors", "BS16Ambigous", ""), DialogBox.Styles.W1_Ok, ML.GetTxt("Errors", "Caption", ""), 0, Nothing)
+                DialogBox.Show(ML.GetTxt("Errors", "BS16Ambigous", ""), DialogBox.Styles.Err, ML.GetTxt("Errors", "Caption", ""), 0, Nothing)
                 MAIN.Logger.Log(LogType.Error, ProcessId.KO, _
                                String.Format("{0} [ArtNr={1}]", ML.GetTxt("Errors", "BS16Ambigous", ""), ArtNr))
                 txtArtNr.SelectAll()

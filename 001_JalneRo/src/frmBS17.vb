@@ -140,7 +140,7 @@ Public Class frmBS17
         If MAIN.GetMenge(txtMenge.Text) <= 0 Then
 
             DialogBox.Show(ML.GetTxt("Errors", "BS17Menge", ""), _
-                            DialogBox.Styles.Style1, _
+                            DialogBox.Styles.Err, _
                             ML.GetTxt("Errors", "Caption", ""), _
                             0, _
                             Nothing)
@@ -171,7 +171,7 @@ Public Class frmBS17
         If Not txtLP.Text.Length = 8 And Not txtLP.Text.Length = 10 Then
 
             DialogBox.Show(ML.GetTxt("Errors", "BS3LPError", ""), _
-                      DialogBox.Styles.Style1, _
+                      DialogBox.Styles.Err, _
                       ML.GetTxt("Errors", "Caption", ""), _
                       0, _
                       Nothing)
@@ -207,7 +207,7 @@ Public Class frmBS17
             If DialogBox.Show(ML.GetTxt("Warnings", "BS17MgeDiff", ""), _
                    DialogBox.BtnCombination.YesNo, _
                    Icons.Information, _
-                   Sounds.Notification, _
+                   Sounds.Warning, _
                    ML.GetTxt("Warnings", "Caption", ""), _
                    0, _
                    Nothing) = System.Windows.Forms.DialogResult.No Then
@@ -232,7 +232,7 @@ Public Class frmBS17
             If DialogBox.Show(ML.GetTxt("Warnings", "BS17LpDiff", ""), _
                                   DialogBox.BtnCombination.YesNo, _
                                   Icons.Information, _
-                                  Sounds.Notification, _
+                                  Sounds.Warning, _
                                   ML.GetTxt("Warnings", "Caption", ""), _
                                   0, _
                                   Nothing) = System.Windows.Forms.DialogResult.No Then

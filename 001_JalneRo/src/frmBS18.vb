@@ -57,14 +57,14 @@ Public Class frmBS18
         If (reply = "ERROR") Then Return False
 
         If (reply = "NOK1") Then
-            DalleTro.Windows.Forms.DialogBox.Show(ML.GetTxt("Errors", "BS18AufNotFound", ""), DalleTro.Windows.Forms.DialogBox.Styles.Error, ML.GetTxt("Errors", "Caption", ""), 0, Nothing)
+            DalleTro.Windows.Forms.DialogBox.Show(ML.GetTxt("Errors", "BS18AufNotFound", ""), DalleTro.Windows.Forms.DialogBox.Styles.Err, ML.GetTxt("Errors", "Caption", ""), 0, Nothing)
             MAIN.Logger.Log(LogType.Error, ProcessId.KOF, String.Format("{0} [Lagerauftrag={1}]", ML.GetTxt("Errors", "BS18AufNotFound", ""), txtAuf.Text))
             txtAuf.Focus()
             Return False
         End If
 
         If (reply = "NOK2") Then
-            DalleTro.Windows.Forms.DialogBox.Show(ML.GetTxt("Errors", "BS18AufStatus", ""), DalleTro.Windows.Forms.DialogBox.Styles.Error, ML.GetTxt("Errors", "Caption", ""), 0, Nothing)
+            DalleTro.Windows.Forms.DialogBox.Show(ML.GetTxt("Errors", "BS18AufStatus", ""), DalleTro.Windows.Forms.DialogBox.Styles.Err, ML.GetTxt("Errors", "Caption", ""), 0, Nothing)
             MAIN.Logger.Log(LogType.Error, ProcessId.KOF, String.Format("{0} [Lagerauftrag={1}]", ML.GetTxt("Errors", "BS18AufStatus", ""), txtAuf.Text))
             txtAuf.Focus()
             Return False
@@ -75,7 +75,7 @@ Public Class frmBS18
         fields = reply.Split("|"c)
 
         If fields.Length <> 2 Then
-            DalleTro.Windows.Forms.DialogBox.Show(ML.GetTxt("Errors", "BadScriptReply", ""), DalleTro.Windows.Forms.DialogBox.Styles.Error, ML.GetTxt("Errors", "Caption", ""), 0, Nothing)
+            DalleTro.Windows.Forms.DialogBox.Show(ML.GetTxt("Errors", "BadScriptReply", ""), DalleTro.Windows.Forms.DialogBox.Styles.Err, ML.GetTxt("Errors", "Caption", ""), 0, Nothing)
             Return False
         End If
 

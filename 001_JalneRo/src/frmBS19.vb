@@ -68,7 +68,7 @@ Public Class frmBS19
                 Dim PosRow As DtSt.KOFPosRow = LookupPos(ArtNr)
 
                 If PosRow Is Nothing Then
-                    DialogBox.Show(ML.GetTxt("Errors", "BS19ArtNotFound", ""), DialogBox.Styles.Small, ML.GetTxt("Errors", "Caption", ""), 0, Nothing)
+                    DialogBox.Show(ML.GetTxt("Errors", "BS19ArtNotFound", ""), DialogBox.Styles.Err, ML.GetTxt("Errors", "Caption", ""), 0, Nothing)
                     MAIN.Logger.Log(LogType.Error, ProcessId.KOF, String.Format("{0} [ArtNr={1}]", ML.GetTxt("Errors", "BS19ArtNotFound", ""), ArtNr))
                     txtArtNr.SelectAll()
                     txtArtNr.Focus()
@@ -97,7 +97,7 @@ Public Class frmBS19
         ' Only lines with SNPflicht "1" may continue. Other lines show an error and keep the input
         ' selected for a new scan.
         If Row.SNPflicht <> "1" Then
-            DialogBox.Show(ML.GetTxt("Errors", "BS19SN", ""), DialogBox.Styles.Small, ML.GetTxt("Errors", "Caption", ""), 0, Nothing)
+            DialogBox.Show(ML.GetTxt("Errors", "BS19SN", ""), DialogBox.Styles.Err, ML.GetTxt("Errors", "Caption", ""), 0, Nothing)
             MAIN.Logger.Log(LogType.Error, ProcessId.KOF, String.Format("{0} [ArtNr={1}]", ML.GetTxt("Errors", "BS19SN", ""), Row.ArtikelNr))
             txtArtNr.SelectAll()
             txtArtNr.Focus()

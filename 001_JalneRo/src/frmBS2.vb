@@ -93,7 +93,7 @@ Partial Public Class frmBS2
 
 			' On no match the input stays selected, so the next scan overwrites it.
 			If Position Is Nothing Then
-				DalleTro.Windows.Forms.DialogBox.Show(ML.GetTxt("Errors", "BS2ArtNotFound", ""), DalleTro.Windows.Forms.DialogBox.Styles.AcceptOnly, ML.GetTxt("Errors", "Caption", ""), 0, Nothing)
+				DalleTro.Windows.Forms.DialogBox.Show(ML.GetTxt("Errors", "BS2ArtNotFound", ""), DalleTro.Windows.Forms.DialogBox.Styles.Err, ML.GetTxt("Errors", "Caption", ""), 0, Nothing)
                 MAIN.Logger.Log(LogType.Error, ProcessId.EL, String.Format("{0} [ArtNr={1}]", ML.GetTxt("Errors", "BS2ArtNotFound", ""), ArtNr))
 				txtArtNr.SelectAll()
 				txtArtNr.Focus()

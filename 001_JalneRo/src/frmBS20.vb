@@ -7,7 +7,7 @@ Public Class frmBS20
 
         ' A serial already known skips this screen and goes straight to frmBS21.
         If Not String.IsNullOrEmpty(SN) Then
-            frmBS21.Proceed(PosRow, SN, True)
+            MAIN.frmBS21.Proceed(PosRow, SN, True)
         Else
 
             lblAuf.Text = Data.KOFKopf(0).AuftragsNr
@@ -53,11 +53,11 @@ Public Class frmBS20
     End Sub
 
     Private Sub btnBackML_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBackML.Click
-        frmBS19.Proceed(False)
+        MAIN.frmBS19.Proceed(False)
     End Sub
 
     Private Sub btnNextML_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNextML.Click
-        frmBS21.Proceed(Me.PosRow, txtSn.Text, True)
+        MAIN.frmBS21.Proceed(Me.PosRow, txtSn.Text, True)
     End Sub
 
     Private Sub EnableButtons()

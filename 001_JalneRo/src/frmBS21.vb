@@ -95,7 +95,7 @@ Public Class frmBS21
                 Dim PosRow As KOFPosRow = LookupPos(ArtNr)
 
                 If PosRow Is Nothing Then
-                    DialogBox.Show(ML.GetTxt("Errors", "BS21ArtNotFound", ""), DialogBox.Styles.Critical, ML.GetTxt("Errors", "Caption", ""), 0, Nothing)
+                    DialogBox.Show(ML.GetTxt("Errors", "BS21ArtNotFound", ""), DialogBox.Styles.Err, ML.GetTxt("Errors", "Caption", ""), 0, Nothing)
                     MAIN.Logger.Log(LogType.Error, ProcessId.KOF, String.Format("{0} [ArtNr={1}]", ML.GetTxt("Errors", "BS21ArtNotFound", ""), ArtNr))
 
                     txtArtNr.SelectAll()
@@ -123,7 +123,7 @@ Public Class frmBS21
     Private Sub TakeRow(ByVal Row As KOFPosRow, ByVal SNKomp As String)
         ' Only positions with SNPflicht "1" go to serial entry.
         If Row.SNPflicht <> "1" Then
-            DialogBox.Show(ML.GetTxt("Errors", "BS21SN", ""), DialogBox.Styles.Critical, ML.GetTxt("Errors", "Caption", ""), 0, Nothing)
+            DialogBox.Show(ML.GetTxt("Errors", "BS21SN", ""), DialogBox.Styles.Err, ML.GetTxt("Errors", "Caption", ""), 0, Nothing)
             MAIN.Logger.Log(LogType.Error, ProcessId.KOF, String.Format("{0} [ArtNr={1}]", ML.GetTxt("Errors", "BS21SN", ""), Row.ArtikelNr))
 
             txtArtNr.SelectAll()

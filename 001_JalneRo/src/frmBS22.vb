@@ -98,7 +98,7 @@ Partial Public Class frmBS22
                     ' Check article number
                     If Not String.IsNullOrEmpty(ArtNr) Then
                         If ArtNr <> PosRowKomp.ArtikelNr Then
-                            DalleTro.Windows.Forms.DialogBox.Show(ML.GetTxt("Errors", "BS22Art", ""), DalleTro.Windows.Forms.DialogBox.Styles.Error, ML.GetTxt("Errors", "Caption", ""), 0, Nothing)
+                            DalleTro.Windows.Forms.DialogBox.Show(ML.GetTxt("Errors", "BS22Art", ""), DalleTro.Windows.Forms.DialogBox.Styles.Err, ML.GetTxt("Errors", "Caption", ""), 0, Nothing)
                             MAIN.Logger.Log(LogType.Error, ProcessId.KOF, String.Format("{0} [S/N={1}]", ML.GetTxt("Errors", "BS22Art", ""), SN))
                             txtSn.SelectAll()
                             txtSn.Focus()

@@ -113,7 +113,7 @@ Public Class frmBS23
         ' trimmed, so spaces count.
         If txtZLP.Text.Length <> 8 And _
            txtZLP.Text.Length <> 10 Then
-            DialogBox.Show(ML.GetTxt("Errors", "BS3LPError", ""), DialogBox.Styles.Style2, ML.GetTxt("Errors", _
+            DialogBox.Show(ML.GetTxt("Errors", "BS3LPError", ""), DialogBox.Styles.Err, ML.GetTxt("Errors", _
                 "Caption", ""), 0, Nothing)
             MAIN.Logger.Log( _
                 LogType.Error, ProcessId.KOF, _

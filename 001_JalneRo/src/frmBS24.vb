@@ -48,7 +48,7 @@ Public Class frmBS24
             Select Case lstrResult
                 Case "NOK1" ' Lagerauftragsnummer nicht gefunden
                     DalleTro.Windows.Forms.DialogBox.Show(ML.GetTxt("Errors", "BS24AufNotFound", ""), _
-                        DalleTro.Windows.Forms.DialogBox.Styles.OK, _
+                        DalleTro.Windows.Forms.DialogBox.Styles.Err, _
                         ML.GetTxt("Errors", "Caption", ""), 0, Nothing)
                     MAIN.Logger.Log(LogType.Error, ProcessId.VE, String.Format( _
                         "{0} [Lagerauftrag={1}]", ML.GetTxt("Errors", "BS24AufNotFound", ""), txtAuf.Text))
@@ -56,7 +56,7 @@ Public Class frmBS24
                     Return False
                 Case "NOK2" ' Lagerauftrag nicht in den richtigen Status gesetzt
                     DalleTro.Windows.Forms.DialogBox.Show(ML.GetTxt("Errors", "BS24AufStatus", ""), _
-                        DalleTro.Windows.Forms.DialogBox.Styles.OK, _
+                        DalleTro.Windows.Forms.DialogBox.Styles.Err, _
                         ML.GetTxt("Errors", "Caption", ""), 0, Nothing)
                     MAIN.Logger.Log(LogType.Error, ProcessId.VE, String.Format( _
                         "{0} [Lagerauftrag={1}]", ML.GetTxt("Errors", "BS24AufStatus", ""), txtAuf.Text))

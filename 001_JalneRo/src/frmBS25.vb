@@ -113,7 +113,7 @@ Public Class frmBS25
                 Dim PosRows() As DtSt.VEPosRow = LookupPos(ArtNr)
                 If PosRows.Length = 0 Then
                     ' kein Treffer, ergo kein Eintrag mit dieser ArtNr
-                    DialogBox.Show(ML.GetTxt("Errors", "BS25ArtNotFound", ""), DialogBox.Styles.OKOnly, ML.GetTxt("Errors", "Caption", ""), 0, Nothing)
+                    DialogBox.Show(ML.GetTxt("Errors", "BS25ArtNotFound", ""), DialogBox.Styles.Err, ML.GetTxt("Errors", "Caption", ""), 0, Nothing)
                     MAIN.Logger.Log(LogType.Error, ProcessId.VE, String.Format("{0} [ArtNr={1}]", ML.GetTxt("Errors", "BS25ArtNotFound", ""), ArtNr))
                     txtArtNr.SelectAll()
                     txtArtNr.Focus()

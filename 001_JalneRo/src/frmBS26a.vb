@@ -98,13 +98,13 @@ Public Class frmBS26a
 
 #Region "Buttons"
     Private Sub btnBackML_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBackML.Click
-        frmBS26.Proceed()
+        MAIN.frmBS26.Proceed()
     End Sub
 
     Private Sub btnPrintML_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPrintML.Click
         ' On failure the form stays open with its inputs and TransGuid for a retry.
         If Print() Then
-            frmBS26.Proceed()
+            MAIN.frmBS26.Proceed()
         End If
     End Sub
 

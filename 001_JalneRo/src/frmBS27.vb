@@ -71,7 +71,7 @@ Public Class frmBS27
 
     Private Sub btnBackML_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnBackML.Click
 
-        frmBS25.Proceed(False)
+        MAIN.frmBS25.Proceed(False)
 
     End Sub
 
@@ -80,7 +80,7 @@ Public Class frmBS27
         If Not MengeCheck() Then Exit Sub
 
         If Save() Then
-            frmBS25.Proceed(True)
+            MAIN.frmBS25.Proceed(True)
         Else
             txtMenge.SelectAll()
             txtMenge.Focus()

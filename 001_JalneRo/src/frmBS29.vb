@@ -73,7 +73,7 @@ Public Class frmBS29
                     ' --> wenn dataset da trage ein in detailbildschirm 
                     ' --> weiter zu BS30
                     If Not GetInfo(txt) Then
-                        DalleTro.Windows.Forms.DialogBox.Show(ML.GetTxt("Errors", "BS29ArtNotFound", ""), DalleTro.Windows.Forms.DialogBox.Styles.Critical, ML.GetTxt("Errors", "Caption", ""), 0, Nothing)
+                        DalleTro.Windows.Forms.DialogBox.Show(ML.GetTxt("Errors", "BS29ArtNotFound", ""), DalleTro.Windows.Forms.DialogBox.Styles.Err, ML.GetTxt("Errors", "Caption", ""), 0, Nothing)
                         MAIN.Logger.Log(LogType.Error, ProcessId.IV, String.Format("{0} [ArtNr={1}]", ML.GetTxt("Errors", "BS29ArtNotFound", ""), txt))
                         txtArtNr.SelectAll()
                         txtArtNr.Focus()

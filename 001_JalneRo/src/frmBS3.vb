@@ -59,7 +59,7 @@ Public Class frmBS3
             ' If Save fails or is declined, control falls through and this form is shown again
             ' with the inputs kept.
             If Save() Then
-                frmBS2.Proceed(True)
+                MAIN.frmBS2.Proceed(True)
                 Exit Sub
             End If
         End If
@@ -75,7 +75,7 @@ Public Class frmBS3
         ' Booking needs both quantity and bin. For serial-number lines the confirmation checkbox
         ' must also be ticked.
         btnSaveML.Enabled = (txtMenge.Text <> "") And (txtLP.Text <> "")
-        If PosRow.SNPflicht = "1" Then
+        If PosRow IsNot Nothing AndAlso PosRow.SNPflicht = "1" Then
             btnSaveML.Enabled = (txtMenge.Text <> "") And (txtLP.Text <> "") _
                                 And (cbxSnML.Checked = True)
         End If
@@ -152,7 +152,7 @@ Public Class frmBS3
 #Region "Printing: SN"
 
     Private Sub btnSnPrintML_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSnPrintML.Click
-        frmBS3a.Proceed(PosRow, False, 0)
+        MAIN.frmBS3a.Proceed(PosRow, False, 0)
     End Sub
 
 #End Region
@@ -160,11 +160,11 @@ Public Class frmBS3
 #Region "Click Back/Save/Info"
 
     Private Sub btnBackML_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnBackML.Click
-        frmBS2.Proceed(False)
+        MAIN.frmBS2.Proceed(False)
     End Sub
 
     Private Sub btnInfoML_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnInfoML.Click
-        frmBS4.Proceed(PosRow)
+        MAIN.frmBS4.Proceed(PosRow)
     End Sub
 
     Private Sub btnSaveML_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSaveML.Click
@@ -177,12 +177,12 @@ Public Class frmBS3
         If Not bPrinted AndAlso PosRow.EttPflicht = "1" Then
             ' Label printing is required first. The entered quantity is passed on, and booking
             ' resumes in ProceedFromPrinting once frmBS3a returns.
-            frmBS3a.Proceed(PosRow, True, GetMenge(txtMenge.Text))
+            MAIN.frmBS3a.Proceed(PosRow, True, GetMenge(txtMenge.Text))
             Exit Sub
         End If
 
         If Save() Then
-            frmBS2.Proceed(True)
+            MAIN.frmBS2.Proceed(True)
         Else
             'Bei allfällig erfolgten Fehlern Markierung der Menge wiederherstellen
             txtMenge.SelectAll()
@@ -209,7 +209,7 @@ Public Class frmBS3
         ' The bin must be exactly 8 or 10 characters long. Any other length, including empty, is
         ' rejected and logged.
         If txtLP.Text.Length <> 8 And txtLP.Text.Length <> 10 Then
-            DialogBox.Show(ML.GetTxt("Errors", "BS3LPError", ""), DialogBox.Styles.OkOnly, ML.GetTxt("Errors", "Caption", ""), 0, Nothing)
+            DialogBox.Show(ML.GetTxt("Errors", "BS3LPError", ""), DialogBox.Styles.Err, ML.GetTxt("Errors", "Caption", ""), 0, Nothing)
             Logger.Log(LogType.Error, ProcessId.EL, String.Format("{0} [LP={1}]", ML.GetTxt("Errors", "BS3LPError", ""), txtLP.Text))
             txtLP.Focus()
             txtLP.SelectAll()

@@ -102,7 +102,7 @@ Public Class frmBS30
     Private Function LPCheck() As Boolean
         ' The bin must be exactly 8 or 10 characters long.
         If txtLP.Text.Length <> 8 And txtLP.Text.Length <> 10 Then
-            DialogBox.Show(ML.GetTxt("Errors", "BS3LPError", ""), DialogBox.Styles.Medium, ML.GetTxt("Errors", "Caption", ""), 0, Nothing)
+            DialogBox.Show(ML.GetTxt("Errors", "BS3LPError", ""), DialogBox.Styles.Err, ML.GetTxt("Errors", "Caption", ""), 0, Nothing)
             MAIN.Logger.Log(LogType.Error, ProcessId.IV, String.Format("{0} [LP={1}]", ML.GetTxt("Errors", "BS3LPError", ""), txtLP.Text))
             txtLP.Focus()
             txtLP.SelectAll()
@@ -123,7 +123,7 @@ Public Class frmBS30
         ' Changing the bin of an existing position does not alter that row. The count is posted
         ' against a new row for the entered bin instead.
         If PosRow.IsNew = "0" AndAlso PosRow.LP <> txtLP.Text Then
-            If MAIN.ShowStandardMessageBox("frmBS30c", DialogBox.IconTypes.Question, New String() {PosRow.ArtikelNr, txtLP.Text}) = DialogBox.Answers.No Then
+            If MAIN.ShowStandardMessageBox("frmBS30c", 1, New String() {PosRow.ArtikelNr, txtLP.Text}) = 1 Then
                 txtLP.SelectAll()
                 txtLP.Focus()
                 Return False
@@ -138,13 +138,13 @@ Public Class frmBS30
         If IVPosRow.IsNew = "0" AndAlso sMenge <> sSollMenge Then
             If Not Difference Then
                 Difference = True
-                MAIN.ShowStandardMessageBox("frmBS30a", DialogBox.IconTypes.Question, New String() {})
+                MAIN.ShowStandardMessageBox("frmBS30a", 1, New String() {})
                 txtMenge.Text = ""
                 txtLP.Text = ""
                 txtMenge.Focus()
                 Return False
             Else
-                If MAIN.ShowStandardMessageBox("frmBS30b", DialogBox.IconTypes.Question, New String() {}) = DialogBox.Answers.No Then
+                If MAIN.ShowStandardMessageBox("frmBS30b", 1, New String() {}) = 1 Then
                     txtMenge.Text = ""
                     txtLP.Text = ""
                     txtMenge.Focus()

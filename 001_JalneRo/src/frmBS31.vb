@@ -125,7 +125,7 @@ Public Class frmBS31
         'if NOK1, no article was found
         If Info = "NOK1" Then
             DialogBox.Show(ML.GetTxt("Errors", "BS31NotFound", ""), _
-                           DialogBox.Styles.Error, ML.GetTxt("Errors", "Caption", ""), 0, Nothing)
+                           DialogBox.Styles.Err, ML.GetTxt("Errors", "Caption", ""), 0, Nothing)
             MAIN.Logger.Log(LogType.Error, ProcessId.ENT, _
                             String.Format("{0} [ArtikelNr={1}]", _
                                           ML.GetTxt("Errors", "BS31NotFound", ""), ArtNr))

@@ -38,7 +38,7 @@ Public Class frmBS4
         ' Clearing and accepting leaves no rows or pending deletions behind.
         Data.ELInfo.Clear()
         Data.ELInfo.AcceptChanges()
-        ActiveWindow = frmBS3
+        ActiveWindow = MAIN.frmBS3
     End Sub
 
     Private Sub UpdateTotalMenge()

@@ -170,8 +170,8 @@ Public Class frmLogin
                     Exit Sub
                 End If
 
-                ' aufrufen des entsprechenden menuscreens
-                MAIN.frmMenu.Proceed()
+                ' Standortauswahl; deren Weiter führt ins Menü
+                MAIN.frmStandort.Proceed()
 
             End If
 
@@ -192,7 +192,7 @@ Public Class frmLogin
         If DialogBox.Show(ML.GetTxt("Questions", "AppEnd", ""), DialogBox.BtnCombination.YesNo, _
             Icons.Question, Sounds.Question, ML.GetTxt("Questions", "AppEndCaption", ""), 0, Nothing) = Windows.Forms.DialogResult.Yes Then
 
-            MAIN.pText.Icon = IconStorage.GetIcon(Icons.Offline, 16)
+            MAIN.pText.Icon = IconStorage.GetIcon(Icons.ShutDown, 16)
             MAIN.pText.Text = ML.GetTxt("frmLogin", "LosCon", "")
             ' System components are restored before exit because this form hides the start button.
             DeviceUI.EnableSystemComponents()
@@ -247,8 +247,8 @@ Public Class frmLogin
         End If
 
         If response.StartsWith("NOK") Then
-            DialogBox.Show(ML.GetTxt("Errors", "User", ""), DialogBox.BtnCombination.OK, _
-                                   Icons.Info, Sounds.Question, ML.GetTxt("Errors", "Caption", ""), 0, Nothing)
+            DialogBox.Show(ML.GetTxt("Errors", "User", ""), DialogBox.BtnCombination.OkOnly, _
+                                   Icons.Information, Sounds.Question, ML.GetTxt("Errors", "Caption", ""), 0, Nothing)
             Return False
         End If
 

@@ -22,7 +22,7 @@ Public Class frmMenu
     End Sub
 
     Private Sub btnLogoff_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnLogoffML.Click
-        If DialogBox.Show(ML.GetTxt("Questions", "Logoff", ""), DialogBox.Styles.YesNo, ML.GetTxt("Questions", "AppEndCaption", ""), 1, Nothing) = DialogResult.No Then Exit Sub
+        If DialogBox.Show(ML.GetTxt("Questions", "Logoff", ""), DialogBox.Styles.Question, ML.GetTxt("Questions", "AppEndCaption", ""), 1, Nothing) = DialogResult.No Then Exit Sub
 
         MAIN.frmLogin.Proceed()
     End Sub

@@ -83,7 +83,7 @@ Public Class frmSetup
 
     Private Sub btnCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCancelML.Click
         SaveChanges(True)
-        frmMenu.Proceed()
+        MAIN.frmMenu.Proceed()
     End Sub
 
     Private Sub btnSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSaveML.Click
@@ -92,7 +92,7 @@ Public Class frmSetup
 
     Private Sub btnStatus_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnStatusML.Click
         SaveChanges(True)
-        frmStatus.Proceed()
+        MAIN.frmStatus.Proceed()
     End Sub
 
     Private Sub SaveChanges(ByVal Ask As Boolean)

@@ -27,7 +27,7 @@ Public Class frmStandort
     Private Sub btnLogoffML_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLogoffML.Click
 
         Dim question As String = ML.GetTxt("Questions", "Logoff", "")
-        Dim style As DalleTro.Windows.Forms.DialogBox.Styles = DalleTro.Windows.Forms.DialogBox.Styles.YesNo
+        Dim style As DalleTro.Windows.Forms.DialogBox.Styles = DalleTro.Windows.Forms.DialogBox.Styles.Question
         Dim Caption As String = ML.GetTxt("Questions", "AppEndCaption", "")
         Dim Buttondefault As Integer = 1
         Dim obj As Control = Nothing

@@ -55,7 +55,7 @@ Partial Public Class DialogBox
     ''' The style fixes the buttons, the sound and a 32 px icon. Question gives Yes and No, and
     ''' every other style gives OK only. Styles.None leaves both sound and icon as Nothing.
     ''' </summary>
-    Public Shared Function Show(ByVal Prompt As String, ByVal Style As Styles, ByVal Title As String, Optional ByVal DefaultButton As Integer = 0, Optional ByRef CustomControl As Control = Nothing) As DialogResult
+    Public Shared Function Show(ByVal Prompt As String, Optional ByVal Style As Styles = Styles.None, Optional ByVal Title As String = "", Optional ByVal DefaultButton As Integer = 0, Optional ByRef CustomControl As Control = Nothing) As DialogResult
         Dim sBtns() As String, icoIcon As System.Drawing.Icon, iSound() As Byte
 
         Select Case Style

@@ -29,6 +29,7 @@ Partial Public Class DialogBox
                 .FormBorderStyle = FormBorderStyle.None
                 .ControlBox = False
                 .WindowState = FormWindowState.Normal
+                .StartPosition = FormStartPosition.Manual 'else the desktop ignores the Location set below
             End With
             AddHandler MyForm.Paint, AddressOf MyForm_Paint
             AddHandler MyForm.Activated, AddressOf MyForm_Activated
