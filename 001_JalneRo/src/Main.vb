@@ -175,7 +175,8 @@ Friend Class MAIN
 
         Set(ByVal Value As Form)
             ' The new form is shown before the old one is hidden, and the status bar moves into
-            ' it. Value must not be Nothing.
+            ' it. Value must not be Nothing. Like on the device, every form fills the screen from its top left.
+            Value.StartPosition = FormStartPosition.Manual
             Value.Show()
 
             DeviceUI.HideStartButton()

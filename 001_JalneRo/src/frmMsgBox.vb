@@ -66,9 +66,13 @@ Public Class frmMsgBox
             End If
         End If
         Me.Text = _Caption
+        ' Kept so ShowDialog can hand the active window back after closing.
+        parentOfStatus = MAIN.Status.Parent
         MAIN.ActiveWindow = Me
+        ' A form already shown can't be shown modally on the desktop.
+        Me.Hide()
         MyBase.ShowDialog()
-        ' Restores the form whose status bar was taken over in Activated.
+        ' Restores the form whose status bar was taken over.
         MAIN.ActiveWindow = CType(CObj(parentOfStatus), Form)
         Return MsgBoxResponse
     End Function
@@ -90,8 +94,6 @@ Public Class frmMsgBox
     Dim parentOfStatus As Control
 
     Private Sub frmMsgBox_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
-        ' Kept so ShowDialog can hand the active window back after closing.
-        parentOfStatus = MAIN.Status.Parent
         MAIN.Status.Parent = Me
         MAIN.Status.BringToFront()
         DeviceUI.HideStartButton()
