@@ -6,7 +6,8 @@ Imports System.Threading
 Imports JalneRo
 
 Public Module App
-    Public Const Port As Integer = 8181
+    ''' <summary>The server's port: JALNERO_TEST_PORT, else 8181.</summary>
+    Public ReadOnly Port As Integer = CInt(If(Environment.GetEnvironmentVariable("JALNERO_TEST_PORT"), "8181"))
     Private UiThread As Thread
 
     ''' <summary>Starts server and program once; later calls return at once.</summary>
@@ -15,7 +16,7 @@ Public Module App
         Dim dir As String = Path.GetDirectoryName(GetType(App).Assembly.Location) & Path.DirectorySeparatorChar
         DalvozaServer.Server.Start(Port, Path.Combine(dir, "ServerData.xml"))
         Dim cfg As String = Path.Combine(dir, "Configuration.xml")
-        File.WriteAllText(cfg, File.ReadAllText(cfg).Replace("127.0.0.1:8080", "127.0.0.1:" & Port))
+        File.WriteAllText(cfg, Text.RegularExpressions.Regex.Replace(File.ReadAllText(cfg), "127\.0\.0\.1:\d+", "127.0.0.1:" & Port))
         ' The loader's folder beside the program folder, as start.sh lays it out.
         Dim loader As String = Path.Combine(Path.GetDirectoryName(dir.TrimEnd(Path.DirectorySeparatorChar)), "BrasaVio")
         Directory.CreateDirectory(loader)
