@@ -249,7 +249,9 @@ Public Class StatusField
       ' Docks to the bottom of the parent's client area. The width changes with it, so panel
       ' widths are recomputed below.
       Me.Top = ParentX.ClientSize.Height - Me.Height
-      Me.Width = ParentX.Width
+      Me.Width = ParentX.ClientSize.Width
+      ' On the desktop a Graphics keeps the size its window had when it was made, so it is made anew.
+      Graph = Me.CreateGraphics
     End If
     Panels.ReAllign(Nothing)
     Refresh()

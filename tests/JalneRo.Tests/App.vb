@@ -25,6 +25,8 @@ Public Module App
         UiThread.SetApartmentState(ApartmentState.STA)
         UiThread.IsBackground = True
         UiThread.Start()
+        ' The UI thread is to run MAIN's shared set-up: the status bar belongs to the thread that makes it.
+        WaitFor(Function() Application.OpenForms.Count > 0)
         WaitFor(Function() MAIN.frmLogin IsNot Nothing AndAlso MAIN.frmLogin.IsHandleCreated AndAlso MAIN.ActiveWindow Is MAIN.frmLogin)
         WaitFor(Function() MAIN.ServerWatcher.ServerConnected)
     End Sub
@@ -147,3 +149,18 @@ Public Module App
         End SyncLock
     End Function
 End Module
+
+''' <summary>
+''' Starts the program before the first app test is compiled: Mono's compiler runs MAIN's shared
+''' set-up on the thread that compiles a method reading MAIN's fields.
+''' </summary>
+<CollectionDefinition("App")>
+Public Class AppCollection
+    Implements ICollectionFixture(Of AppStart)
+End Class
+
+Public Class AppStart
+    Public Sub New()
+        App.Start()
+    End Sub
+End Class
