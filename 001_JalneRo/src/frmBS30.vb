@@ -157,10 +157,10 @@ Public Class frmBS30
         ' quantity is sent with format F0.
         Dim sRes As String = MAIN.Scripter.ExecuteScript("BS30_IV_SET_POS", New String() {KopfRow.RefIdKopf, KopfRow.LO, IVPosRow.RefIdPos, MAIN.FormatDecimal(txtMenge.Text, False, "F0"), txtLP.Text, sPickStart, IVPosRow.IsNew, IVPosRow.ArtikelNr, IVPosRow.ArtikelText1, IVPosRow.ArtikelText2, IVPosRow.BME}, "|", True).Trim
 
-        ' After the script call, a row marked new is removed from the local table whether or not
-        ' the call returned ERROR. Only an existing row is kept.
+        ' After a booked call, a row marked new is removed from the local table; after ERROR it
+        ' stays, since this screen still shows it. Only an existing row is kept.
         bKeepPos = True
-        If IVPosRow.IsNew = "1" Then
+        If IVPosRow.IsNew = "1" AndAlso sRes <> "ERROR" Then
             MAIN.Data.IVPos.RemoveIVPosRow(IVPosRow)
             MAIN.Data.IVPos.AcceptChanges()
             bKeepPos = False

@@ -93,6 +93,12 @@ Public Class frmMsgBox
     End Sub
     Dim parentOfStatus As Control
 
+    Private Sub frmMsgBox_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
+        ' Mono's ShowDialog disables every open form, this one too since ActiveWindow has shown it, and a
+        ' disabled form doesn't close. Hidden, it hands the status bar back before Mono destroys its handle.
+        If Me.Visible Then Me.Enabled = True Else MAIN.Status.Parent = parentOfStatus
+    End Sub
+
     Private Sub frmMsgBox_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         MAIN.Status.Parent = Me
         MAIN.Status.BringToFront()
