@@ -19,5 +19,8 @@ if [ -z "${DISPLAY:-}" ]; then
     xvfb=$!
     export DISPLAY=:99
     sleep 1
+    # A small window manager activates the forms as the device does.
+    matchbox-window-manager -use_titlebar no &
+    xvfb="$xvfb $!"
 fi
 cd "$app" && mono JalneRo.exe
