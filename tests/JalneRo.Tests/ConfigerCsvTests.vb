@@ -11,11 +11,7 @@ Public Class ConfigerCsvTests
     ''' reference the client; then MAIN.Data.ELInfo can take its place.
     ''' </summary>
     Private Shared Function NewELInfo() As DataTable
-        Dim Table As New DataTable("ELInfo")
-        For Each Name As String In New String() {"LO", "LP", "Menge", "BME"}
-            Table.Columns.Add(Name, GetType(String))
-        Next
-        Return Table
+        Return New JalneRo.DtSt().ELInfo
     End Function
 
     <Fact>
