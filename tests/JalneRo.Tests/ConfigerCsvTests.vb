@@ -6,10 +6,7 @@ Imports DalleTro.Data
 ''' </summary>
 Public Class ConfigerCsvTests
 
-    ''' <summary>
-    ''' Same columns as DtSt.ELInfo (all String), standing in for the typed table until the tests
-    ''' reference the client; then MAIN.Data.ELInfo can take its place.
-    ''' </summary>
+    ''' <summary>A new typed DtSt.ELInfo table of the client, as frmBS4 fills it.</summary>
     Private Shared Function NewELInfo() As DataTable
         Return New JalneRo.DtSt().ELInfo
     End Function
