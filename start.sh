@@ -1,5 +1,5 @@
 #!/usr/bin/env bash
-# Starts the server stand-in (stubs/DalvozaServer) on 127.0.0.1, port JALNERO_PORT (8080), and the program. Without a
+# Starts the server stand-in (stubs/DalvozaServer) on 127.0.0.1, port SERVER_PORT (8080), and the program. Without a
 # DISPLAY the program runs on Xvfb display :99 with the device's 240x320 screen.
 set -euo pipefail
 cd "$(dirname "$0")"
@@ -8,7 +8,7 @@ app=001_JalneRo/src/bin/Debug/net48
 # The loader's folder beside the program folder, laid out from its stand-in.
 mkdir -p "$app/../BrasaVio"
 cp stubs/BrasaVio/BrasaVio.Configuration.xml "$app/../BrasaVio/"
-port=${JALNERO_PORT:-8080}
+port=${SERVER_PORT:-8080}
 sed -i -E "s#127\.0\.0\.1:[0-9]+#127.0.0.1:$port#" "$app/Configuration.xml"
 export MONO_IOMAP=all
 mono stubs/DalvozaServer/bin/Debug/net48/DalvozaServer.exe "$port" &

@@ -1,6 +1,3 @@
-Option Strict Off
-Option Explicit On
-
 Namespace DalvozaWS
 
     ''' <summary>
@@ -16,7 +13,7 @@ Namespace DalvozaWS
 
         Public Sub New()
             MyBase.New()
-            ' Address the proxy was generated from; DalvozaScripter sets the configured Url.
+            ' Default address; DalvozaScripter sets the configured Url.
             Me.Url = "http://127.0.0.1:8080/remws/remoting.asmx"
         End Sub
 

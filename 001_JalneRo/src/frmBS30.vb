@@ -157,10 +157,10 @@ Public Class frmBS30
         ' quantity is sent with format F0.
         Dim sRes As String = MAIN.Scripter.ExecuteScript("BS30_IV_SET_POS", New String() {KopfRow.RefIdKopf, KopfRow.LO, IVPosRow.RefIdPos, MAIN.FormatDecimal(txtMenge.Text, False, "F0"), txtLP.Text, sPickStart, IVPosRow.IsNew, IVPosRow.ArtikelNr, IVPosRow.ArtikelText1, IVPosRow.ArtikelText2, IVPosRow.BME}, "|", True).Trim
 
-        ' After a booked call, a row marked new is removed from the local table; after ERROR it
-        ' stays, since this screen still shows it. Only an existing row is kept.
+        ' After the script call, a row marked new is removed from the local table, unless the call
+        ' returned ERROR for the row this screen still shows. An existing row is kept.
         bKeepPos = True
-        If IVPosRow.IsNew = "1" AndAlso sRes <> "ERROR" Then
+        If IVPosRow.IsNew = "1" AndAlso (sRes <> "ERROR" OrElse IVPosRow IsNot PosRow) Then
             MAIN.Data.IVPos.RemoveIVPosRow(IVPosRow)
             MAIN.Data.IVPos.AcceptChanges()
             bKeepPos = False

@@ -29,11 +29,6 @@ Public Module Server
         worker.Start()
     End Sub
 
-    Public Sub [Stop]()
-        If Listener IsNot Nothing Then Listener.Close()
-        Listener = Nothing
-    End Sub
-
     Private Sub Serve()
         Dim l As HttpListener = Listener
         Do While l.IsListening

@@ -6,8 +6,8 @@ Imports System.Threading
 Imports JalneRo
 
 Public Module App
-    ''' <summary>The server's port: JALNERO_TEST_PORT, else 8181.</summary>
-    Public ReadOnly Port As Integer = CInt(If(Environment.GetEnvironmentVariable("JALNERO_TEST_PORT"), "8181"))
+    ''' <summary>The server's port: TEST_SERVER_PORT, else 8181.</summary>
+    Public ReadOnly Port As Integer = CInt(If(Environment.GetEnvironmentVariable("TEST_SERVER_PORT"), "8181"))
     Private UiThread As Thread
 
     ''' <summary>Starts server and program once; later calls return at once.</summary>
@@ -110,10 +110,6 @@ Public Module App
     Public Sub Scan(ByVal field As Control, ByVal text As String)
         field.Text = text
         Raise(field, "OnKeyPress", New KeyPressEventArgs(ChrW(Keys.Enter)))
-    End Sub
-
-    Public Sub Key(ByVal control As Control, ByVal keyCode As Keys)
-        Raise(control, "OnKeyDown", New KeyEventArgs(keyCode))
     End Sub
 
     Private Sub Raise(ByVal control As Control, ByVal method As String, ByVal e As EventArgs)

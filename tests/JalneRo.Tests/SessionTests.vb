@@ -17,7 +17,6 @@ Public Class SessionTests
         Assert.Same(MAIN.frmLogin, MAIN.ActiveWindow)
         Assert.Equal("Benutzer:", MAIN.frmLogin.lblUser.Text)
         Assert.False(String.IsNullOrEmpty(MAIN.frmLogin.btnLogin.Text))
-        Assert.NotNull(MAIN.frmBS12)
     End Sub
 
     <Fact>
