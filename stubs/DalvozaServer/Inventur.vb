@@ -32,9 +32,7 @@ Public Module Inventur
     ''' <summary>Request: Mandant|UserID|ArtikelNr. Reply: IVInfo CSV ArtBez1;ArtBez2;BME, one row; NOK1 for an unknown article.</summary>
     <Script("BS29_IV_GET_INFO")>
     Function GetInfo(ByVal r As Request) As String
-        Dim art As DataRow = Find("Artikel", "ArtikelNr", r.Arg(2))
-        If art Is Nothing Then Return "NOK1"
-        Return Csv(New String() {"ArtBez1", "ArtBez2", "BME"}, New String()() {New String() {Text(art, "Bez1"), Text(art, "Bez2"), Text(art, "BME")}})
+        Return Umlagerung.GetText(r)
     End Function
 
     ''' <summary>
@@ -47,9 +45,7 @@ Public Module Inventur
     Function SetPos(ByVal r As Request) As String
         Dim kopf As DataRow = OffeneListe(r.Arg(2))
         If Text(kopf, "LO") <> r.Arg(3) Then Throw New Refusal("Lagerort " & r.Arg(3) & " nicht in Inventurliste " & Text(kopf, "InvList"))
-        If Find("Lagerplatz", "LO", r.Arg(3), "LP", r.Arg(6)) Is Nothing Then
-            Throw New Refusal("Lagerplatz " & r.Arg(3) & "/" & r.Arg(6) & " unbekannt")
-        End If
+        Wareneingang.CheckBin(r.Arg(3), r.Arg(6))
         Dim pos As DataRow = Find("InventurPos", "RefIdKopf", r.Arg(2), "RefIdPos", r.Arg(4))
         If pos Is Nothing Then
             If r.Arg(8) <> "1" Then Throw New Refusal("Inventurposition " & r.Arg(4) & " unbekannt")
@@ -81,8 +77,7 @@ Public Module Inventur
 
     ''' <summary>The list, refused when it is unknown or closed.</summary>
     Private Function OffeneListe(ByVal refIdKopf As String) As DataRow
-        Dim kopf As DataRow = Find("Inventurliste", "RefIdKopf", refIdKopf)
-        If kopf Is Nothing Then Throw New Refusal("Inventurliste " & refIdKopf & " unbekannt")
+        Dim kopf As DataRow = Auftragskopf("Inventurliste", refIdKopf, "Inventurliste")
         If Text(kopf, "Status") <> "offen" Then Throw New Refusal("Inventurliste " & Text(kopf, "InvList") & " ist abgeschlossen")
         Return kopf
     End Function

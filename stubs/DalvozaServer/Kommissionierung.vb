@@ -20,16 +20,13 @@ Public Module Kommissionierung
         Dim benutzer As String = Text(kopf, "Benutzer")
         If Text(kopf, "Status") = "abgeschlossen" OrElse (benutzer <> "" AndAlso benutzer <> r.Arg(1)) Then Return "NOK2"
         SetText(kopf, "Benutzer", r.Arg(1))
-        Return Csv(KopfSpalten, {kopf}) & "|" &
-            Csv(PosSpalten, Rows("KOLieferscheinPos", "RefIdKopf", Text(kopf, "RefIdKopf")).Select(AddressOf PosZeile))
+        Return Csv(KopfSpalten, {kopf}) & "|" & PosCsv(PosSpalten, Rows("KOLieferscheinPos", "RefIdKopf", Text(kopf, "RefIdKopf")))
     End Function
 
     ''' <summary>Request: Mandant|UserID|RefIdKopf;RefIdKopf…. Releases the notes; picks stay booked. Reply: OK.</summary>
     <Script("BS15_KO_SET_CANCEL")>
     Function SetCancel(ByVal r As Request) As String
-        For Each kopf As DataRow In Lieferscheine(r.Arg(2))
-            SetText(kopf, "Benutzer", "")
-        Next
+        Freigeben(r.Arg(2), Nothing)
         Return "OK"
     End Function
 
@@ -49,9 +46,7 @@ Public Module Kommissionierung
                                       Throw New Refusal("Lieferschein " & Text(kopf, "AuftragsNr") & " ist nicht erfasst")
                                   End If
                                   Dim artNr As String = Text(pos, "ArtikelNr"), lo As String = r.Arg(5), lp As String = r.Arg(6)
-                                  If Find("Lagerplatz", "LO", lo, "LP", lp) Is Nothing Then
-                                      Throw New Refusal("Lagerplatz " & lo & "/" & lp & " unbekannt")
-                                  End If
+                                  Wareneingang.CheckBin(lo, lp)
                                   Dim menge As Decimal = Dec(r.Arg(4))
                                   If menge <= 0 OrElse Wareneingang.StockOf(artNr, lo, lp) < menge Then
                                       Throw New Refusal("Menge auf " & lo & "/" & lp & " nicht vorhanden")
@@ -67,10 +62,7 @@ Public Module Kommissionierung
     ''' <summary>Request: Mandant|UserID|RefIdKopf;RefIdKopf…. Closes and releases the notes. Reply: 0 (no errors).</summary>
     <Script("BS16_KO_SET_END")>
     Function SetEnd(ByVal r As Request) As String
-        For Each kopf As DataRow In Lieferscheine(r.Arg(2))
-            SetText(kopf, "Status", "abgeschlossen")
-            SetText(kopf, "Benutzer", "")
-        Next
+        Freigeben(r.Arg(2), "abgeschlossen")
         Return "0"
     End Function
 
@@ -80,30 +72,25 @@ Public Module Kommissionierung
     ''' </summary>
     <Script("BS16_KO_SET_PAUSE")>
     Function SetPause(ByVal r As Request) As String
-        For Each kopf As DataRow In Lieferscheine(r.Arg(2))
-            SetText(kopf, "Status", "pausiert")
-            SetText(kopf, "Benutzer", "")
-        Next
+        Freigeben(r.Arg(2), "pausiert")
         Return "0"
-    End Function
-
-    Private Function PosZeile(ByVal p As DataRow) As String()
-        Dim art As DataRow = Find("Artikel", "ArtikelNr", Text(p, "ArtikelNr"))
-        Return {Text(p, "RefIdKopf"), Text(p, "RefIdPos"), Text(p, "PosNr"), Text(p, "ArtikelNr"),
-                Text(art, "Bez1"), Text(art, "Bez2"), Text(art, "SNPflicht"), Text(p, "Ziel"),
-                Text(p, "SollMenge"), Num(Dec(Text(p, "IstMenge"))), Text(art, "BME"),
-                Text(p, "Lagerort"), Text(p, "Lagerplatz"), Text(p, "Finished")}
     End Function
 
     ''' <summary>The notes of a ';'-separated RefIdKopf list, refused when one is unknown.</summary>
     Private Function Lieferscheine(ByVal ids As String) As List(Of DataRow)
         Dim result As New List(Of DataRow)
         For Each id As String In ids.Split(";"c)
-            Dim kopf As DataRow = Find("KOLieferschein", "RefIdKopf", id)
-            If kopf Is Nothing Then Throw New Refusal("Lieferschein " & id & " unbekannt")
-            result.Add(kopf)
+            result.Add(Auftragskopf("KOLieferschein", id, "Lieferschein"))
         Next
         Return result
     End Function
+
+    ''' <summary>Releases the notes of a ';'-separated RefIdKopf list, setting their status when one is given.</summary>
+    Private Sub Freigeben(ByVal ids As String, ByVal status As String)
+        For Each kopf As DataRow In Lieferscheine(ids)
+            If status IsNot Nothing Then SetText(kopf, "Status", status)
+            SetText(kopf, "Benutzer", "")
+        Next
+    End Sub
 
 End Module

@@ -16,12 +16,9 @@ Public Module Konfiguration
     <Script("BS18_KOF_GET_POS")>
     Function GetPos(ByVal r As Request) As String
         Dim kopf As DataRow = Find("KOFAuftrag", "AuftragsNr", r.Arg(2))
-        If kopf Is Nothing Then Return "NOK1"
-        Dim benutzer As String = Text(kopf, "Benutzer")
-        If Text(kopf, "Status") <> "offen" OrElse (benutzer <> "" AndAlso benutzer <> r.Arg(1)) Then Return "NOK2"
-        SetText(kopf, "Benutzer", r.Arg(1))
-        Return Csv(KopfSpalten, {kopf}) & "|" &
-            Csv(PosSpalten, Rows("KOFAuftragPos", "RefIdKopf", Text(kopf, "RefIdKopf")).Select(AddressOf PosZeile))
+        Dim nok As String = Reservieren(kopf, r.Arg(1))
+        If nok <> "" Then Return nok
+        Return Csv(KopfSpalten, {kopf}) & "|" & PosCsv(PosSpalten, Rows("KOFAuftragPos", "RefIdKopf", Text(kopf, "RefIdKopf")))
     End Function
 
     ''' <summary>
@@ -44,9 +41,7 @@ Public Module Konfiguration
                                   Try
                                       For Each d As Dictionary(Of String, String) In ParseCsv(r.Arg(4))
                                           Dim pos As DataRow = Position(r.Arg(2), d("RefIdPos"))
-                                          If Find("Lagerplatz", "LO", d("LagerOrt"), "LP", d("LagerPlatz")) Is Nothing Then
-                                              Throw New Refusal("Lagerplatz " & d("LagerOrt") & "/" & d("LagerPlatz") & " unbekannt")
-                                          End If
+                                          Wareneingang.CheckBin(d("LagerOrt"), d("LagerPlatz"))
                                           AddRow("KOFAusbau", "RefIdKopf", r.Arg(2), "RefIdPos", d("RefIdPos"), "SnNr", d("SnNr"),
                                                  "LagerOrt", d("LagerOrt"), "LagerPlatz", d("LagerPlatz"), "Defekt", d("Defekt"))
                                           Dim sn As DataRow = Find("Seriennummer", "SN", d("SnNr"), "ArtikelNr", Text(pos, "ArtikelNr"))
@@ -95,8 +90,7 @@ Public Module Konfiguration
     ''' </summary>
     <Script("BS19_KOF_SET_END")>
     Function SetEnd(ByVal r As Request) As String
-        Dim kopf As DataRow = Find("KOFAuftrag", "RefIdKopf", r.Arg(2))
-        If kopf Is Nothing Then Throw New Refusal("Lagerauftrag " & r.Arg(2) & " unbekannt")
+        Dim kopf As DataRow = Auftragskopf("KOFAuftrag", r.Arg(2), "Lagerauftrag")
         SetText(kopf, "Benutzer", "")
         If Rows("KOFAuftragPos", "RefIdKopf", r.Arg(2), "Typ", "K").All(
             Function(p) Text(Find("Artikel", "ArtikelNr", Text(p, "ArtikelNr")), "SNPflicht") <> "1" OrElse
@@ -104,12 +98,6 @@ Public Module Konfiguration
             SetText(kopf, "Status", "erledigt")
         End If
         Return "OK"
-    End Function
-
-    Private Function PosZeile(ByVal p As DataRow) As String()
-        Dim art As DataRow = Find("Artikel", "ArtikelNr", Text(p, "ArtikelNr"))
-        Return {Text(p, "RefIdPos"), Text(p, "PosNr"), Text(p, "ArtikelNr"), Text(art, "Bez1"), Text(art, "Bez2"),
-                Text(p, "SollMenge"), Text(art, "BME"), Text(art, "SNPflicht")}
     End Function
 
     ''' <summary>The position of the order, refused when the order has none with this id.</summary>

@@ -17,12 +17,9 @@ Public Module Reparatur
     <Script("BS09_REP_GET_POS")>
     Private Function GetPos(ByVal r As Request) As String
         Dim kopf As DataRow = Find("Reparatur", "RepNr", r.Arg(2))
-        If kopf Is Nothing Then Return "NOK1"
-        Dim benutzer As String = Text(kopf, "Benutzer")
-        If Text(kopf, "Status") <> "offen" OrElse (benutzer <> "" AndAlso benutzer <> r.Arg(1)) Then Return "NOK2"
-        SetText(kopf, "Benutzer", r.Arg(1))
-        Return Csv(KopfSpalten, {kopf}) & "|" &
-            Csv(PosSpalten, Rows("ReparaturPos", "RefIdKopf", Text(kopf, "RefIdKopf")).Select(AddressOf PosZeile))
+        Dim nok As String = Reservieren(kopf, r.Arg(1))
+        If nok <> "" Then Return nok
+        Return Csv(KopfSpalten, {kopf}) & "|" & PosCsv(PosSpalten, Rows("ReparaturPos", "RefIdKopf", Text(kopf, "RefIdKopf")))
     End Function
 
     ''' <summary>
@@ -43,17 +40,7 @@ Public Module Reparatur
     ''' </summary>
     <Script("BS11a_REP_SET_PRINT")>
     Private Function SetPrint(ByVal r As Request) As String
-        Return Once(r.Arg(7), Function()
-                                  Dim pos As DataRow = Find("ReparaturPos", "RefIdKopf", r.Arg(2), "RefIdPos", r.Arg(3))
-                                  If pos Is Nothing Then Throw New Refusal("Reparaturposition " & r.Arg(3) & " unbekannt")
-                                  If Find("Values", "Key", "Printer", "ID", r.Arg(6)) Is Nothing Then
-                                      Throw New Refusal("Drucker " & r.Arg(6) & " unbekannt")
-                                  End If
-                                  AddRow("Druckauftrag", "Skript", r.Script, "RefIdKopf", r.Arg(2), "RefIdPos", r.Arg(3),
-                                         "ArtikelNr", Text(pos, "ArtikelNr"), "AnzSN", r.Arg(4), "AnzEtt", r.Arg(5),
-                                         "Drucker", r.Arg(6), "Benutzer", r.Arg(1))
-                                  Return "OK"
-                              End Function)
+        Return Druckauftrag(r, "ReparaturPos", "Reparaturposition", True)
     End Function
 
     ''' <summary>
@@ -65,25 +52,10 @@ Public Module Reparatur
     <Script("BS12_REP_SET_POS")>
     Private Function SetPos(ByVal r As Request) As String
         Return Once(r.Arg(8), Function()
-                                  Dim pos As DataRow = OffenePos(r.Arg(2))
-                                  If Find("Lagerplatz", "LO", r.Arg(5), "LP", r.Arg(6)) Is Nothing Then
-                                      Throw New Refusal("Lagerplatz " & r.Arg(5) & "/" & r.Arg(6) & " unbekannt")
-                                  End If
-                                  Dim artikelNr As String = Text(pos, "ArtikelNr")
+                                  Dim pos As DataRow = OffenePos("ReparaturPos", "Reparaturposition", r.Arg(2), "Reparatur", "Reparaturauftrag", "Reparaturauftrag")
                                   Dim repNr As String = Text(Find("Reparatur", "RefIdKopf", Text(pos, "RefIdKopf")), "RepNr")
-                                  Dim menge As Decimal = Dec(r.Arg(4))
-                                  Dim ist As Decimal = Dec(Text(pos, "IstMenge")) + menge
-                                  SetText(pos, "IstMenge", Num(ist))
-                                  If ist = Dec(Text(pos, "SollMenge")) Then SetText(pos, "Finished", "1")
-                                  Wareneingang.BookStock(artikelNr, r.Arg(5), r.Arg(6), menge)
-                                  For Each subPos As Dictionary(Of String, String) In ParseCsv(r.Arg(7))
-                                      Dim sn As DataRow = Find("Seriennummer", "SN", subPos("SN"))
-                                      If sn Is Nothing Then sn = AddRow("Seriennummer", "SN", subPos("SN"), "Palette", "")
-                                      SetText(sn, "ArtikelNr", artikelNr)
-                                      SetText(sn, "LO", r.Arg(5))
-                                      SetText(sn, "LP", r.Arg(6))
-                                      SetText(sn, "Status", "Lager")
-                                      AddRow("ReparaturInfo", "SN", subPos("SN"), "ArtikelNr", artikelNr,
+                                  For Each sn As String In Wareneingang.BookPosition(pos, r.Arg(4), r.Arg(5), r.Arg(6), r.Arg(7))
+                                      AddRow("ReparaturInfo", "SN", sn, "ArtikelNr", Text(pos, "ArtikelNr"),
                                              "AuftragsNr", repNr, "BewDatum", Now.ToString("yyyy-MM-dd"))
                                   Next
                                   Return "OK"
@@ -96,41 +68,14 @@ Public Module Reparatur
     ''' </summary>
     <Script("BS10_REP_SET_END")>
     Private Function SetEnd(ByVal r As Request) As String
-        Dim kopf As DataRow = Auftrag(r.Arg(2))
-        SetText(kopf, "Benutzer", "")
-        If Rows("ReparaturPos", "RefIdKopf", r.Arg(2), "Finished", "0").Count = 0 Then SetText(kopf, "Status", "abgeschlossen")
-        Return "OK"
+        Return Beenden(Auftragskopf("Reparatur", r.Arg(2), "Reparaturauftrag"), "ReparaturPos", "abgeschlossen")
     End Function
 
     ''' <summary>Request: Mandant|UserID|RefIdKopf. Drops the repair order without bookings: releases it. Reply: OK.</summary>
     <Script("BS10_REP_SET_CANCEL")>
     Private Function SetCancel(ByVal r As Request) As String
-        SetText(Auftrag(r.Arg(2)), "Benutzer", "")
+        SetText(Auftragskopf("Reparatur", r.Arg(2), "Reparaturauftrag"), "Benutzer", "")
         Return "OK"
-    End Function
-
-    Private Function PosZeile(ByVal p As DataRow) As String()
-        Dim art As DataRow = Find("Artikel", "ArtikelNr", Text(p, "ArtikelNr"))
-        Return {Text(p, "RefIdPos"), Text(p, "PosNr"), Text(p, "ArtikelNr"),
-                Text(art, "Bez1"), Text(art, "Bez2"), Text(art, "SNPflicht"), Text(art, "EttPflicht"),
-                Text(p, "AnzEtt"), Text(p, "SollMenge"), Num(Dec(Text(p, "IstMenge"))), Text(art, "BME"),
-                Text(p, "Lagerort"), Text(p, "Lagerplatz"), Text(p, "Finished")}
-    End Function
-
-    Private Function Auftrag(ByVal refIdKopf As String) As DataRow
-        Dim kopf As DataRow = Find("Reparatur", "RefIdKopf", refIdKopf)
-        If kopf Is Nothing Then Throw New Refusal("Reparaturauftrag " & refIdKopf & " unbekannt")
-        Return kopf
-    End Function
-
-    ''' <summary>The position, refused when it is unknown or its order is not open.</summary>
-    Private Function OffenePos(ByVal refIdPos As String) As DataRow
-        Dim pos As DataRow = Find("ReparaturPos", "RefIdPos", refIdPos)
-        If pos Is Nothing Then Throw New Refusal("Reparaturposition " & refIdPos & " unbekannt")
-        If Text(Auftrag(Text(pos, "RefIdKopf")), "Status") <> "offen" Then
-            Throw New Refusal("Reparaturauftrag zu Position " & refIdPos & " ist nicht offen")
-        End If
-        Return pos
     End Function
 
 End Module

@@ -17,8 +17,7 @@ Public Module Retoure
         Dim kopf As DataRow = Find("Retoure", "RetNr", r.Arg(2))
         If kopf Is Nothing Then Return "NOK1"
         If Text(kopf, "Status") <> "offen" Then Return "NOK2"
-        Return Csv(KopfSpalten, {kopf}) & "|" &
-            Csv(PosSpalten, Rows("RetourePos", "RefIdKopf", Text(kopf, "RefIdKopf")).Select(AddressOf PosZeile))
+        Return Csv(KopfSpalten, {kopf}) & "|" & PosCsv(PosSpalten, Rows("RetourePos", "RefIdKopf", Text(kopf, "RefIdKopf")))
     End Function
 
     ''' <summary>
@@ -30,24 +29,7 @@ Public Module Retoure
     <Script("BS08_RET_SET_POS")>
     Private Function SetPos(ByVal r As Request) As String
         Return Once(r.Arg(8), Function()
-                                  Dim pos As DataRow = OffenePos(r.Arg(2))
-                                  If Find("Lagerplatz", "LO", r.Arg(5), "LP", r.Arg(6)) Is Nothing Then
-                                      Throw New Refusal("Lagerplatz " & r.Arg(5) & "/" & r.Arg(6) & " unbekannt")
-                                  End If
-                                  Dim artikelNr As String = Text(pos, "ArtikelNr")
-                                  Dim menge As Decimal = Dec(r.Arg(4))
-                                  Dim ist As Decimal = Dec(Text(pos, "IstMenge")) + menge
-                                  SetText(pos, "IstMenge", Num(ist))
-                                  If ist = Dec(Text(pos, "SollMenge")) Then SetText(pos, "Finished", "1")
-                                  Wareneingang.BookStock(artikelNr, r.Arg(5), r.Arg(6), menge)
-                                  For Each subPos As Dictionary(Of String, String) In ParseCsv(r.Arg(7))
-                                      Dim sn As DataRow = Find("Seriennummer", "SN", subPos("SN"))
-                                      If sn Is Nothing Then sn = AddRow("Seriennummer", "SN", subPos("SN"), "Palette", "")
-                                      SetText(sn, "ArtikelNr", artikelNr)
-                                      SetText(sn, "LO", r.Arg(5))
-                                      SetText(sn, "LP", r.Arg(6))
-                                      SetText(sn, "Status", "Lager")
-                                  Next
+                                  Wareneingang.BookPosition(OffenePos(r.Arg(2)), r.Arg(4), r.Arg(5), r.Arg(6), r.Arg(7))
                                   Return "OK"
                               End Function)
     End Function
@@ -66,18 +48,9 @@ Public Module Retoure
         Return "OK"
     End Function
 
-    Private Function PosZeile(ByVal p As DataRow) As String()
-        Dim art As DataRow = Find("Artikel", "ArtikelNr", Text(p, "ArtikelNr"))
-        Return {Text(p, "RefIdPos"), Text(p, "PosNr"), Text(p, "ArtikelNr"),
-                Text(art, "Bez1"), Text(art, "Bez2"), Text(art, "SNPflicht"), Text(art, "EttPflicht"),
-                Text(p, "AnzEtt"), Text(p, "SollMenge"), Num(Dec(Text(p, "IstMenge"))), Text(art, "BME"),
-                Text(p, "Lagerort"), Text(p, "Lagerplatz"), Text(p, "Finished")}
-    End Function
-
     ''' <summary>The return, refused when it is unknown or closed.</summary>
     Private Function OffeneRetoure(ByVal refIdKopf As String) As DataRow
-        Dim kopf As DataRow = Find("Retoure", "RefIdKopf", refIdKopf)
-        If kopf Is Nothing Then Throw New Refusal("Retoure " & refIdKopf & " unbekannt")
+        Dim kopf As DataRow = Auftragskopf("Retoure", refIdKopf, "Retoure")
         If Text(kopf, "Status") <> "offen" Then Throw New Refusal("Retoure " & Text(kopf, "RetNr") & " ist abgeschlossen")
         Return kopf
     End Function

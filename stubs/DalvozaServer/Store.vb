@@ -1,5 +1,6 @@
 ' Stand-in server's data: ServerData.xml read into a DataSet (one table per element name, one
-' String column per attribute), changed in memory as the client books.
+' String column per attribute), changed in memory as the client books; with the order and
+' position steps the workflows share.
 Imports System.Globalization
 Imports System.Text
 
@@ -114,5 +115,88 @@ Public Module Store
             result.Add(row)
         Next
         Return result
+    End Function
+
+    ''' <summary>The order head with this RefIdKopf, refused as "name RefIdKopf unbekannt" when there is none.</summary>
+    Public Function Auftragskopf(ByVal tableName As String, ByVal refIdKopf As String, ByVal name As String) As DataRow
+        Dim kopf As DataRow = Find(tableName, "RefIdKopf", refIdKopf)
+        If kopf Is Nothing Then Throw New Refusal(name & " " & refIdKopf & " unbekannt")
+        Return kopf
+    End Function
+
+    ''' <summary>
+    ''' Reserves the order head (found by its number) for the user: "" when done, NOK1 when there is
+    ''' none, NOK2 when it is not open or another user holds it.
+    ''' </summary>
+    Public Function Reservieren(ByVal kopf As DataRow, ByVal benutzer As String) As String
+        If kopf Is Nothing Then Return "NOK1"
+        Dim halter As String = Text(kopf, "Benutzer")
+        If Text(kopf, "Status") <> "offen" OrElse (halter <> "" AndAlso halter <> benutzer) Then Return "NOK2"
+        SetText(kopf, "Benutzer", benutzer)
+        Return ""
+    End Function
+
+    ''' <summary>Releases the order head and sets its status when none of its positions in posTable is unfinished. Reply: OK.</summary>
+    Public Function Beenden(ByVal kopf As DataRow, ByVal posTable As String, ByVal status As String) As String
+        SetText(kopf, "Benutzer", "")
+        If Rows(posTable, "RefIdKopf", Text(kopf, "RefIdKopf"), "Finished", "0").Count = 0 Then SetText(kopf, "Status", status)
+        Return "OK"
+    End Function
+
+    ''' <summary>
+    ''' The position, refused as "posName RefIdPos unbekannt" when it is unknown or (refIdKopf given)
+    ''' of another order, as "auftrag zu Position RefIdPos ist nicht offen" when its order is not open.
+    ''' </summary>
+    Public Function OffenePos(ByVal posTable As String, ByVal posName As String, ByVal refIdPos As String, ByVal kopfTable As String,
+                              ByVal kopfName As String, ByVal auftrag As String, Optional ByVal refIdKopf As String = Nothing) As DataRow
+        Dim pos As DataRow = Find(posTable, "RefIdPos", refIdPos)
+        If pos Is Nothing OrElse (refIdKopf IsNot Nothing AndAlso Text(pos, "RefIdKopf") <> refIdKopf) Then
+            Throw New Refusal(posName & " " & refIdPos & " unbekannt")
+        End If
+        If Text(Auftragskopf(kopfTable, Text(pos, "RefIdKopf"), kopfName), "Status") <> "offen" Then
+            Throw New Refusal(auftrag & " zu Position " & refIdPos & " ist nicht offen")
+        End If
+        Return pos
+    End Function
+
+    ''' <summary>
+    ''' CSV of order positions in the given columns: ArtikelBez1, ArtikelBez2, SNPflicht, EttPflicht
+    ''' and BME from the position's article, IstMenge as a number, the others from the position.
+    ''' </summary>
+    Public Function PosCsv(ByVal columns As String(), ByVal positions As IEnumerable(Of DataRow)) As String
+        Return Csv(columns, positions.Select(
+                   Function(p)
+                       Dim art As DataRow = Find("Artikel", "ArtikelNr", Text(p, "ArtikelNr"))
+                       Return columns.Select(Function(c) PosWert(p, art, c)).ToArray()
+                   End Function))
+    End Function
+
+    Private Function PosWert(ByVal p As DataRow, ByVal art As DataRow, ByVal column As String) As String
+        Select Case column
+            Case "ArtikelBez1" : Return Text(art, "Bez1")
+            Case "ArtikelBez2" : Return Text(art, "Bez2")
+            Case "SNPflicht", "EttPflicht", "BME" : Return Text(art, column)
+            Case "IstMenge" : Return Num(Dec(Text(p, column)))
+        End Select
+        Return Text(p, column)
+    End Function
+
+    ''' <summary>
+    ''' A SET_PRINT request, Mandant|UserID|RefIdKopf|RefIdPos|AnzSN|AnzEtt|Drucker|TransGuid: records
+    ''' the print job in Druckauftrag, once per TransGuid; refuses a position of posTable not in the
+    ''' order ("posName RefIdPos unbekannt") and, with checkPrinter, an unknown printer. Reply: OK.
+    ''' </summary>
+    Public Function Druckauftrag(ByVal r As Request, ByVal posTable As String, ByVal posName As String, ByVal checkPrinter As Boolean) As String
+        Return Once(r.Arg(7), Function()
+                                  Dim pos As DataRow = Find(posTable, "RefIdKopf", r.Arg(2), "RefIdPos", r.Arg(3))
+                                  If pos Is Nothing Then Throw New Refusal(posName & " " & r.Arg(3) & " unbekannt")
+                                  If checkPrinter AndAlso Find("Values", "Key", "Printer", "ID", r.Arg(6)) Is Nothing Then
+                                      Throw New Refusal("Drucker " & r.Arg(6) & " unbekannt")
+                                  End If
+                                  AddRow("Druckauftrag", "Skript", r.Script, "RefIdKopf", r.Arg(2), "RefIdPos", r.Arg(3),
+                                         "ArtikelNr", Text(pos, "ArtikelNr"), "AnzSN", r.Arg(4), "AnzEtt", r.Arg(5),
+                                         "Drucker", r.Arg(6), "Benutzer", r.Arg(1))
+                                  Return "OK"
+                              End Function)
     End Function
 End Module

@@ -35,9 +35,7 @@ Public Module Umlagerung
                                    Dim artNr As String = r.Arg(3), qlo As String = r.Arg(4), qlp As String = r.Arg(5)
                                    Dim zlo As String = r.Arg(6), zlp As String = r.Arg(7)
                                    Dim menge As Decimal = Dec(r.Arg(8))
-                                   If Find("Lagerplatz", "LO", zlo, "LP", zlp) Is Nothing Then
-                                       Throw New Refusal("Lagerplatz " & zlo & "/" & zlp & " unbekannt")
-                                   End If
+                                   Wareneingang.CheckBin(zlo, zlp)
                                    If menge <= 0 OrElse Wareneingang.StockOf(artNr, qlo, qlp) < menge Then
                                        Throw New Refusal("Menge auf " & qlo & "/" & qlp & " nicht vorhanden")
                                    End If
@@ -60,9 +58,7 @@ Public Module Umlagerung
     ''' <summary>Request: Mandant|UserID|RefIdKopf. Closes the transfer list. Reply: OK.</summary>
     <Script("BS13_UL_SET_END")>
     Function SetEnd(ByVal r As Request) As String
-        Dim liste As DataRow = Find("ULListe", "RefIdKopf", r.Arg(2))
-        If liste Is Nothing Then Throw New Refusal("Umlagerliste " & r.Arg(2) & " unbekannt")
-        SetText(liste, "Status", "abgeschlossen")
+        SetText(Auftragskopf("ULListe", r.Arg(2), "Umlagerliste"), "Status", "abgeschlossen")
         Return "OK"
     End Function
 

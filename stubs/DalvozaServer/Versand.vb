@@ -16,10 +16,8 @@ Public Module Versand
     <Script("BS24_VE_GET_POS")>
     Function GetKopf(ByVal r As Request) As String
         Dim kopf As DataRow = Find("Versandauftrag", "AuftragsNr", r.Arg(2))
-        If kopf Is Nothing Then Return "NOK1"
-        Dim benutzer As String = Text(kopf, "Benutzer")
-        If Text(kopf, "Status") <> "offen" OrElse (benutzer <> "" AndAlso benutzer <> r.Arg(1)) Then Return "NOK2"
-        SetText(kopf, "Benutzer", r.Arg(1))
+        Dim nok As String = Reservieren(kopf, r.Arg(1))
+        If nok <> "" Then Return nok
         Return Csv(New String() {"RefIdKopf", "AuftragsNr", "Empfanger", "Versandart"}, {kopf})
     End Function
 
@@ -29,14 +27,8 @@ Public Module Versand
     ''' </summary>
     <Script("BS25_VE_GET_POS")>
     Function GetPos(ByVal r As Request) As String
-        Auftrag(r.Arg(2))
-        Return Csv(PosSpalten, Rows("VersandPos", "RefIdKopf", r.Arg(2)).Select(
-                   Function(p)
-                       Dim art As DataRow = Find("Artikel", "ArtikelNr", Text(p, "ArtikelNr"))
-                       Return New String() {Text(p, "RefIdPos"), Text(p, "PosNr"), Text(p, "ArtikelNr"), Text(art, "Bez1"),
-                           Text(art, "Bez2"), Text(p, "SollMenge"), Text(art, "BME"), Text(art, "SNPflicht"),
-                           Num(Dec(Text(p, "IstMenge"))), Text(p, "Finished")}
-                   End Function))
+        Auftragskopf("Versandauftrag", r.Arg(2), "Versandauftrag")
+        Return PosCsv(PosSpalten, Rows("VersandPos", "RefIdKopf", r.Arg(2)))
     End Function
 
     ''' <summary>
@@ -105,17 +97,7 @@ Public Module Versand
     ''' </summary>
     <Script("BS26a_VE_SET_PRINT")>
     Function SetPrint(ByVal r As Request) As String
-        Return Once(r.Arg(7), Function()
-                                  Dim pos As DataRow = Find("VersandPos", "RefIdKopf", r.Arg(2), "RefIdPos", r.Arg(3))
-                                  If pos Is Nothing Then Throw New Refusal("Versandposition " & r.Arg(3) & " unbekannt")
-                                  If Find("Values", "Key", "Printer", "ID", r.Arg(6)) Is Nothing Then
-                                      Throw New Refusal("Drucker " & r.Arg(6) & " unbekannt")
-                                  End If
-                                  AddRow("Druckauftrag", "Skript", r.Script, "RefIdKopf", r.Arg(2), "RefIdPos", r.Arg(3),
-                                         "ArtikelNr", Text(pos, "ArtikelNr"), "AnzSN", r.Arg(4), "AnzEtt", r.Arg(5),
-                                         "Drucker", r.Arg(6), "Benutzer", r.Arg(1))
-                                  Return "OK"
-                              End Function)
+        Return Druckauftrag(r, "VersandPos", "Versandposition", True)
     End Function
 
     ''' <summary>
@@ -151,10 +133,7 @@ Public Module Versand
     ''' </summary>
     <Script("BS25_VE_SET_END")>
     Function SetEnd(ByVal r As Request) As String
-        Dim kopf As DataRow = Auftrag(r.Arg(2))
-        SetText(kopf, "Benutzer", "")
-        If Rows("VersandPos", "RefIdKopf", r.Arg(2), "Finished", "0").Count = 0 Then SetText(kopf, "Status", "versendet")
-        Return "OK"
+        Return Beenden(Auftragskopf("Versandauftrag", r.Arg(2), "Versandauftrag"), "VersandPos", "versendet")
     End Function
 
     ''' <summary>Adds a shipped quantity to the position; finished once IstMenge reaches SollMenge.</summary>
@@ -164,22 +143,9 @@ Public Module Versand
         SetText(pos, "Finished", If(ist >= Dec(Text(pos, "SollMenge")), "1", "0"))
     End Sub
 
-    Private Function Auftrag(ByVal refIdKopf As String) As DataRow
-        Dim kopf As DataRow = Find("Versandauftrag", "RefIdKopf", refIdKopf)
-        If kopf Is Nothing Then Throw New Refusal("Versandauftrag " & refIdKopf & " unbekannt")
-        Return kopf
-    End Function
-
     ''' <summary>The position (of the order, when given), refused when it is unknown or its order is not open.</summary>
     Private Function OffenePos(ByVal refIdKopf As String, ByVal refIdPos As String) As DataRow
-        Dim pos As DataRow = Find("VersandPos", "RefIdPos", refIdPos)
-        If pos Is Nothing OrElse (refIdKopf IsNot Nothing AndAlso Text(pos, "RefIdKopf") <> refIdKopf) Then
-            Throw New Refusal("Versandposition " & refIdPos & " unbekannt")
-        End If
-        If Text(Auftrag(Text(pos, "RefIdKopf")), "Status") <> "offen" Then
-            Throw New Refusal("Versandauftrag zu Position " & refIdPos & " ist nicht offen")
-        End If
-        Return pos
+        Return Store.OffenePos("VersandPos", "Versandposition", refIdPos, "Versandauftrag", "Versandauftrag", "Versandauftrag", refIdKopf)
     End Function
 
 End Module

@@ -17,13 +17,10 @@ Public Module Wareneingang
     <Script("BS01_EL_GET_POS")>
     Function GetPos(ByVal r As Request) As String
         Dim kopf As DataRow = Find("ELBestellung", "BestellNr", r.Arg(2))
-        If kopf Is Nothing Then Return "NOK1"
-        Dim benutzer As String = Text(kopf, "Benutzer")
-        If Text(kopf, "Status") <> "offen" OrElse (benutzer <> "" AndAlso benutzer <> r.Arg(1)) Then Return "NOK2"
-        SetText(kopf, "Benutzer", r.Arg(1))
+        Dim nok As String = Reservieren(kopf, r.Arg(1))
+        If nok <> "" Then Return nok
         SetText(kopf, "Lieferschein", r.Arg(3))
-        Return Csv(KopfSpalten, {kopf}) & "|" &
-            Csv(PosSpalten, Rows("ELBestellPos", "RefIdKopf", Text(kopf, "RefIdKopf")).Select(AddressOf PosZeile))
+        Return Csv(KopfSpalten, {kopf}) & "|" & PosCsv(PosSpalten, Rows("ELBestellPos", "RefIdKopf", Text(kopf, "RefIdKopf")))
     End Function
 
     ''' <summary>
@@ -34,15 +31,8 @@ Public Module Wareneingang
     <Script("BS03_EL_SET_POS")>
     Function SetPos(ByVal r As Request) As String
         Return Once(r.Arg(7), Function()
-                                  Dim pos As DataRow = OffenePos(r.Arg(2))
-                                  If Find("Lagerplatz", "LO", r.Arg(5), "LP", r.Arg(6)) Is Nothing Then
-                                      Throw New Refusal("Lagerplatz " & r.Arg(5) & "/" & r.Arg(6) & " unbekannt")
-                                  End If
-                                  Dim menge As Decimal = Dec(r.Arg(4))
-                                  Dim ist As Decimal = Dec(Text(pos, "IstMenge")) + menge
-                                  SetText(pos, "IstMenge", Num(ist))
-                                  If ist = Dec(Text(pos, "SollMenge")) Then SetText(pos, "Finished", "1")
-                                  BookStock(Text(pos, "ArtikelNr"), r.Arg(5), r.Arg(6), menge)
+                                  BookPosition(OffenePos("ELBestellPos", "Position", r.Arg(2), "ELBestellung", "Wareneingang", "Bestellung"),
+                                               r.Arg(4), r.Arg(5), r.Arg(6), "")
                                   Return "OK"
                               End Function)
     End Function
@@ -53,14 +43,7 @@ Public Module Wareneingang
     ''' </summary>
     <Script("BS03a_EL_SET_PRINT")>
     Function SetPrint(ByVal r As Request) As String
-        Return Once(r.Arg(7), Function()
-                                  Dim pos As DataRow = Find("ELBestellPos", "RefIdKopf", r.Arg(2), "RefIdPos", r.Arg(3))
-                                  If pos Is Nothing Then Throw New Refusal("Position " & r.Arg(3) & " unbekannt")
-                                  AddRow("Druckauftrag", "Skript", r.Script, "RefIdKopf", r.Arg(2), "RefIdPos", r.Arg(3),
-                                         "ArtikelNr", Text(pos, "ArtikelNr"), "AnzSN", r.Arg(4), "AnzEtt", r.Arg(5),
-                                         "Drucker", r.Arg(6), "Benutzer", r.Arg(1))
-                                  Return "OK"
-                              End Function)
+        Return Druckauftrag(r, "ELBestellPos", "Position", False)
     End Function
 
     ''' <summary>Request: Mandant|UserID|ArtikelNr. Reply: ELInfo CSV LO;LP;Menge;BME, one row per bin holding the article.</summary>
@@ -79,16 +62,13 @@ Public Module Wareneingang
     ''' </summary>
     <Script("BS02_EL_SET_END")>
     Function SetEnd(ByVal r As Request) As String
-        Dim kopf As DataRow = Bestellung(r.Arg(2))
-        SetText(kopf, "Benutzer", "")
-        If Rows("ELBestellPos", "RefIdKopf", r.Arg(2), "Finished", "0").Count = 0 Then SetText(kopf, "Status", "erledigt")
-        Return "OK"
+        Return Beenden(Auftragskopf("ELBestellung", r.Arg(2), "Wareneingang"), "ELBestellPos", "erledigt")
     End Function
 
     ''' <summary>Request: Mandant|UserID|RefIdKopf. Drops the receipt without bookings: releases the order. Reply: OK.</summary>
     <Script("BS02_EL_SET_CANCEL")>
     Function SetCancel(ByVal r As Request) As String
-        Dim kopf As DataRow = Bestellung(r.Arg(2))
+        Dim kopf As DataRow = Auftragskopf("ELBestellung", r.Arg(2), "Wareneingang")
         SetText(kopf, "Benutzer", "")
         SetText(kopf, "Lieferschein", "")
         Return "OK"
@@ -106,28 +86,35 @@ Public Module Wareneingang
         SetText(b, "Menge", Num(Dec(Text(b, "Menge")) + menge))
     End Sub
 
-    Private Function PosZeile(ByVal p As DataRow) As String()
-        Dim art As DataRow = Find("Artikel", "ArtikelNr", Text(p, "ArtikelNr"))
-        Return {Text(p, "RefIdPos"), Text(p, "PosNr"), Text(p, "ArtikelNr"), Text(p, "LiefArtikelNr"),
-                Text(art, "Bez1"), Text(art, "Bez2"), Text(art, "SNPflicht"), Text(art, "EttPflicht"),
-                Text(p, "AnzEtt"), Text(p, "SollMenge"), Num(Dec(Text(p, "IstMenge"))), Text(art, "BME"),
-                Text(p, "Lagerort"), Text(p, "Lagerplatz"), Text(p, "Finished")}
-    End Function
+    ''' <summary>Refuses a bin that is not in Lagerplatz.</summary>
+    Public Sub CheckBin(ByVal lo As String, ByVal lp As String)
+        If Find("Lagerplatz", "LO", lo, "LP", lp) Is Nothing Then Throw New Refusal("Lagerplatz " & lo & "/" & lp & " unbekannt")
+    End Sub
 
-    Private Function Bestellung(ByVal refIdKopf As String) As DataRow
-        Dim kopf As DataRow = Find("ELBestellung", "RefIdKopf", refIdKopf)
-        If kopf Is Nothing Then Throw New Refusal("Wareneingang " & refIdKopf & " unbekannt")
-        Return kopf
-    End Function
-
-    ''' <summary>The position, refused when it is unknown or its order is not open.</summary>
-    Private Function OffenePos(ByVal refIdPos As String) As DataRow
-        Dim pos As DataRow = Find("ELBestellPos", "RefIdPos", refIdPos)
-        If pos Is Nothing Then Throw New Refusal("Position " & refIdPos & " unbekannt")
-        If Text(Bestellung(Text(pos, "RefIdKopf")), "Status") <> "offen" Then
-            Throw New Refusal("Bestellung zu Position " & refIdPos & " ist nicht offen")
-        End If
-        Return pos
+    ''' <summary>
+    ''' Books Menge of a position to a bin: adds it to IstMenge (finished when it reaches SollMenge
+    ''' exactly, as the client counts) and to the stock on the bin, and puts each serial of the SubPos
+    ''' CSV (…;SN) there; refuses an unknown bin. Returns the serials.
+    ''' </summary>
+    Public Function BookPosition(ByVal pos As DataRow, ByVal menge As String, ByVal lo As String, ByVal lp As String, ByVal subPos As String) As List(Of String)
+        CheckBin(lo, lp)
+        Dim artikelNr As String = Text(pos, "ArtikelNr")
+        Dim m As Decimal = Dec(menge)
+        Dim ist As Decimal = Dec(Text(pos, "IstMenge")) + m
+        SetText(pos, "IstMenge", Num(ist))
+        If ist = Dec(Text(pos, "SollMenge")) Then SetText(pos, "Finished", "1")
+        BookStock(artikelNr, lo, lp, m)
+        Dim serien As New List(Of String)
+        For Each s As Dictionary(Of String, String) In ParseCsv(subPos)
+            Dim sn As DataRow = Find("Seriennummer", "SN", s("SN"))
+            If sn Is Nothing Then sn = AddRow("Seriennummer", "SN", s("SN"), "Palette", "")
+            SetText(sn, "ArtikelNr", artikelNr)
+            SetText(sn, "LO", lo)
+            SetText(sn, "LP", lp)
+            SetText(sn, "Status", "Lager")
+            serien.Add(s("SN"))
+        Next
+        Return serien
     End Function
 
 End Module
