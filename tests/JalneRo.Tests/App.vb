@@ -72,6 +72,11 @@ Public Module App
         Return texts
     End Function
 
+    ''' <summary>The text of the one dialog an action opens, its wrapped lines joined, answered with the button.</summary>
+    Public Function Said(ByVal action As Action, Optional ByVal button As String = "OK") As String
+        Return Answering(action, button)(0).Replace(vbCrLf, " ")
+    End Function
+
     ''' <summary>The modal dialog that is open: DialogBox's form or frmMsgBox.</summary>
     Private Function OpenDialog() As Form
         For Each f As Form In Application.OpenForms

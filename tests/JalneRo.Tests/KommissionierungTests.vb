@@ -11,11 +11,6 @@ Public Class KommissionierungTests
         Return ServerRows(table, key, value)(0)(column).ToString()
     End Function
 
-    ''' <summary>The error message a scan or click brings up, answered with OK.</summary>
-    Private Shared Function Refused(ByVal action As Action) As String
-        Return Answering(action, "OK")(0).Replace(vbCrLf, " ")
-    End Function
-
     <Fact>
     Public Sub NotesAreCollectedRefusedAndCancelled()
         App.Login("meier", "meier1")
@@ -25,13 +20,13 @@ Public Class KommissionierungTests
                Scan(f.txtLSNr, "800101")
            End Sub)
         Assert.Equal("meier", Server("KOLieferschein", "AuftragsNr", "800101", "Benutzer"))
-        Assert.Equal("Lieferschein bereits erfasst.", Refused(Sub() Scan(f.txtLSNr, "800101")))
-        Assert.Equal("Lieferschein nicht gefunden.", Refused(Sub() Scan(f.txtLSNr, "999999")))
-        Assert.Equal("Lieferschein hat falschen Status.", Refused(Sub() Scan(f.txtLSNr, "800104")))
+        Assert.Equal("Lieferschein bereits erfasst.", Said(Sub() Scan(f.txtLSNr, "800101")))
+        Assert.Equal("Lieferschein nicht gefunden.", Said(Sub() Scan(f.txtLSNr, "999999")))
+        Assert.Equal("Lieferschein hat falschen Status.", Said(Sub() Scan(f.txtLSNr, "800104")))
         Assert.Equal(1, f.smlPos.Items.Count)
 
         Ui(Sub() Click(f.btnOKML))
-        Assert.Equal("Artikel nicht in der Kommissionierliste.", Refused(Sub() Scan(MAIN.frmBS16.txtArtNr, "999999")))
+        Assert.Equal("Artikel nicht in der Kommissionierliste.", Said(Sub() Scan(MAIN.frmBS16.txtArtNr, "999999")))
         ' Nothing picked: "Beenden" goes back without telling the server, the note stays collected.
         Ui(Sub() Click(MAIN.frmBS16.btnExitML))
         Assert.Same(f, MAIN.ActiveWindow)
@@ -139,20 +134,20 @@ Public Class KommissionierungTests
     Public Sub ConfigurationRefusesUnknownOrdersArticlesAndSerialsOfAnotherArticle()
         App.Login("meier", "meier1")
         Ui(Sub() Click(MAIN.frmMenu.btnKOFML))
-        Assert.Equal("Lagerauftrag nicht gefunden.", Refused(Sub() Scan(MAIN.frmBS18.txtAuf, "999999")))
+        Assert.Equal("Lagerauftrag nicht gefunden.", Said(Sub() Scan(MAIN.frmBS18.txtAuf, "999999")))
         Ui(Sub() Scan(MAIN.frmBS18.txtAuf, "900101"))
-        Assert.Equal("Artikel nicht im Lagerauftrag.", Refused(Sub() Scan(MAIN.frmBS19.txtArtNr, "999999")))
-        Assert.Equal("Artikel ohne Seriennummernpflicht.", Refused(Sub() Scan(MAIN.frmBS19.txtArtNr, "400420")))
+        Assert.Equal("Artikel nicht im Lagerauftrag.", Said(Sub() Scan(MAIN.frmBS19.txtArtNr, "999999")))
+        Assert.Equal("Artikel ohne Seriennummernpflicht.", Said(Sub() Scan(MAIN.frmBS19.txtArtNr, "400420")))
         ' A label with the serial skips frmBS20.
         Ui(Sub() Scan(MAIN.frmBS19.txtArtNr, "Terminal|400400||T10000001"))
-        Assert.Equal("Komponente ohne Seriennummernpflicht.", Refused(Sub() Scan(MAIN.frmBS21.txtArtNr, "400420")))
+        Assert.Equal("Komponente ohne Seriennummernpflicht.", Said(Sub() Scan(MAIN.frmBS21.txtArtNr, "400420")))
         Ui(Sub() Scan(MAIN.frmBS21.txtArtNr, "400410"))
-        Assert.Equal("Seriennummer gehört zu einem anderen Artikel.", Refused(Sub() Scan(MAIN.frmBS22.txtSn, "Netzteil|400420||NT1")))
+        Assert.Equal("Seriennummer gehört zu einem anderen Artikel.", Said(Sub() Scan(MAIN.frmBS22.txtSn, "Netzteil|400420||NT1")))
         Ui(Sub()
                Scan(MAIN.frmBS22.txtSn, "HS2000001")
                Click(MAIN.frmBS22.btnExitML)
            End Sub)
-        Assert.Equal("Seriennummer HS2000001 zu Artikel 400410 unbekannt", Refused(Sub() Click(MAIN.frmBS21.btnExitML)))
+        Assert.Equal("Seriennummer HS2000001 zu Artikel 400410 unbekannt", Said(Sub() Click(MAIN.frmBS21.btnExitML)))
         ' The server refused the scanner's serial: the screen stays until it is taken out again.
         Assert.Same(MAIN.frmBS21, MAIN.ActiveWindow)
         Ui(Sub()

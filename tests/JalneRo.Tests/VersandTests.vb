@@ -57,16 +57,16 @@ Public Class VersandTests
     Public Sub VersandRefusesUnknownOrdersAndEmptyDoubleOrForeignSerials()
         App.Login("meier", "meier1")
         Ui(Sub() Click(MAIN.frmMenu.btnVEML))
-        Assert.Equal("Lagerauftrag nicht gefunden.", Refused(Sub() Scan(MAIN.frmBS24.txtAuf, "VA999999")))
-        Assert.Equal("Lagerauftrag hat falschen Status.", Refused(Sub() Scan(MAIN.frmBS24.txtAuf, "VA000202")))
+        Assert.Equal("Lagerauftrag nicht gefunden.", Said(Sub() Scan(MAIN.frmBS24.txtAuf, "VA999999")))
+        Assert.Equal("Lagerauftrag hat falschen Status.", Said(Sub() Scan(MAIN.frmBS24.txtAuf, "VA000202")))
         Ui(Sub()
                Scan(MAIN.frmBS24.txtAuf, "VA000203")
                Scan(MAIN.frmBS25.txtArtNr, "100100")
            End Sub)
-        Assert.Equal("Bitte Seriennummer scannen.", Refused(Sub() Scan(MAIN.frmBS26.txtSn, "")))
+        Assert.Equal("Bitte Seriennummer scannen.", Said(Sub() Scan(MAIN.frmBS26.txtSn, "")))
         Ui(Sub() Scan(MAIN.frmBS26.txtSn, "HS2000099"))
-        Assert.Equal("Seriennummer bereits erfasst.", Refused(Sub() Scan(MAIN.frmBS26.txtSn, "HS2000099")))
-        Assert.Equal("Etikett passt nicht zum Artikel.", Refused(Sub() Scan(MAIN.frmBS26.txtSn, "PAL0002")))
+        Assert.Equal("Seriennummer bereits erfasst.", Said(Sub() Scan(MAIN.frmBS26.txtSn, "HS2000099")))
+        Assert.Equal("Etikett passt nicht zum Artikel.", Said(Sub() Scan(MAIN.frmBS26.txtSn, "PAL0002")))
         Assert.Equal(1, MAIN.frmBS26.lstSn.Items.Count)
         Ui(Sub()
                Click(MAIN.frmBS26.btnBackML)
@@ -74,11 +74,6 @@ Public Class VersandTests
            End Sub)
         Assert.Equal("", ServerRows("Versandauftrag", "RefIdKopf", "VE000603")(0)("Benutzer"))
     End Sub
-
-    ''' <summary>The text of the one error dialog the action opens (wrapped lines joined), answered with OK.</summary>
-    Private Shared Function Refused(ByVal action As Action) As String
-        Return Answering(action, "OK")(0).Replace(vbCrLf, " ")
-    End Function
 
     ''' <summary>Enters quantity and bin in frmBS30 and books them.</summary>
     Private Shared Sub Count(ByVal menge As String, ByVal lp As String)
@@ -129,17 +124,17 @@ Public Class VersandTests
                        MAIN.frmBS28.txtInvList.Text = list
                        Scan(MAIN.frmBS28.txtLO, lo)
                    End Sub
-        Assert.Equal("Inventurliste nicht gefunden.", Refused(Sub() open("INV99-99", "01")))
-        Assert.Equal("Lagerort nicht in der Inventurliste.", Refused(Sub() open("INV24-03", "02")))
-        Assert.Equal("Inventurliste enthält keine Positionen.", Refused(Sub() open("INV24-02", "01")))
+        Assert.Equal("Inventurliste nicht gefunden.", Said(Sub() open("INV99-99", "01")))
+        Assert.Equal("Lagerort nicht in der Inventurliste.", Said(Sub() open("INV24-03", "02")))
+        Assert.Equal("Inventurliste enthält keine Positionen.", Said(Sub() open("INV24-02", "01")))
         Ui(Sub() open("INV24-03", "01"))
-        Assert.Equal("Artikel nicht gefunden.", Refused(Sub() Scan(MAIN.frmBS29.txtArtNr, "999999")))
+        Assert.Equal("Artikel nicht gefunden.", Said(Sub() Scan(MAIN.frmBS29.txtArtNr, "999999")))
         Ui(Sub() Scan(MAIN.frmBS29.txtArtNr, "200200"))
-        Assert.Equal("Lagerplatz ungültig.", Refused(Sub() Count("5", "A01")))
+        Assert.Equal("Lagerplatz ungültig.", Said(Sub() Count("5", "A01")))
         ' A new position the server refuses stays until Zurück drops it.
         Ui(Sub() Click(MAIN.frmBS30.btnBackML))
         Answering(Sub() Scan(MAIN.frmBS29.txtArtNr, "400400"), "Ja")
-        Assert.Contains("unbekannt", Refused(Sub() Count("1", "Z9999999")))
+        Assert.Contains("unbekannt", Said(Sub() Count("1", "Z9999999")))
         Ui(Sub() Click(MAIN.frmBS30.btnBackML))
         Assert.Same(MAIN.frmBS29, MAIN.ActiveWindow)
         Assert.Equal(1, MAIN.Data.IVPos.Count)

@@ -19,11 +19,6 @@ Public Class WareneingangTests
         Assert.Same(MAIN.frmBS2, MAIN.ActiveWindow)
     End Sub
 
-    ''' <summary>Runs an action that opens one dialog, answers it and returns its text on one line.</summary>
-    Private Function Said(ByVal action As Action, ByVal button As String) As String
-        Return Answering(action, button)(0).Replace(vbCrLf, " ")
-    End Function
-
     <Fact>
     Public Sub PositionIsBookedToABinAfterItsLabelsArePrintedAndTheDeliveryEnds()
         OpenDelivery("01/00004711")
