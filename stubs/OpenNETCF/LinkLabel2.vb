@@ -39,6 +39,15 @@ Namespace OpenNETCF.Windows.Forms
             MyBase.OnPaint(e)
         End Sub
 
+        ''' <summary>
+        ''' Paints at once, as a parent's Refresh does on the device, so the label shows while the UI
+        ''' thread is busy (the splash during loading).
+        ''' </summary>
+        Protected Overrides Sub OnInvalidated(ByVal e As InvalidateEventArgs)
+            MyBase.OnInvalidated(e)
+            Update()
+        End Sub
+
         Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
             Invalidate()
             MyBase.OnTextChanged(e)
