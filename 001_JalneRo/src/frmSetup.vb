@@ -106,7 +106,8 @@ Public Class frmSetup
         ' If Save throws, Cfg and the connection settings keep their previous values.
         Try
             Configer.Save()
-            Cfg = Configer
+            ' Cfg reads the saved file, so that edits declined later in this visit never reach it.
+            Cfg.Load()
             ServerWatcher.IP = IP
             Scripter.URL = URL
         Catch ex As Exception

@@ -63,7 +63,7 @@ Public Class ReparaturTests
         Dim texts As List(Of String) = Answering(Sub() Scan(MAIN.frmBS9.txtRepNr, "799999"), "OK")
         texts.AddRange(Answering(Sub() Scan(MAIN.frmBS9.txtRepNr, "700402"), "OK"))
         Assert.Contains("gefunden", texts(0))
-        Assert.Contains("abgeschlossen", texts(1))
+        Assert.Contains("falschen Status", texts(1))
         Assert.Same(MAIN.frmBS9, MAIN.ActiveWindow)
     End Sub
 End Class

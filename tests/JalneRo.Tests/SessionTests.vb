@@ -98,6 +98,30 @@ Public Class SessionTests
         Answering(Sub() Click(MAIN.frmMenu.btnLogoffML), "Ja")
         Assert.Same(MAIN.frmLogin, MAIN.ActiveWindow)
     End Sub
+
+    <Fact>
+    Public Sub ASetupEditDeclinedAfterASaveNeverReachesTheFile()
+        App.Login("meier", "meier1")
+        Dim saved As Byte() = IO.File.ReadAllBytes(MAIN.Cfg.FileName)
+        Try
+            Ui(Sub()
+                   MAIN.frmSetup.Proceed()
+                   MAIN.frmSetup.lvwParameterML.Items.Cast(Of ListViewItem)().First(Function(i) i.Text = "PrinterSN").Selected = True
+                   MAIN.frmSetup.txtValue.Focus()
+                   MAIN.frmSetup.txtValue.Text = "DRUCKER1"
+                   Click(MAIN.frmSetup.btnSaveML)
+                   MAIN.frmSetup.txtValue.Text = "DRUCKER2"
+               End Sub)
+            Answering(Sub() Click(MAIN.frmSetup.btnCancelML), "Nein")
+            App.Login("meier", "meier1")
+            Dim file As New Xml.XmlDocument
+            file.Load(MAIN.Cfg.FileName)
+            Assert.Equal("DRUCKER1", file.SelectSingleNode("Configuration/General/@PrinterSN").Value)
+        Finally
+            IO.File.WriteAllBytes(MAIN.Cfg.FileName, saved)
+            Ui(Sub() MAIN.Cfg.Load())
+        End Try
+    End Sub
 End Class
 
 ''' <summary>The version check's update path ends the program, so this collection runs last.</summary>
