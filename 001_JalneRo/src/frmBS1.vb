@@ -10,8 +10,8 @@ Public Class frmBS1
         txtBestNr1.Text = ""
         txtBestNr2.Text = ""
         txtLiefNr.Text = ""
-        txtBestNr1.Focus()
         If MAIN.ActiveWindow IsNot Me Then MAIN.ActiveWindow = Me
+        txtBestNr1.Focus()
     End Sub
 
 #Region "Control Events"

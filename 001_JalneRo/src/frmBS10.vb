@@ -13,7 +13,6 @@ Public Class frmBS10
     KopfRow = MAIN.Data.REPKopf(0)
 
     txtArtNr.Text = ""
-    txtArtNr.Focus()
 
     ' Without a refresh, the list keeps its old items and filter, and only the selection and input
     ' field are reset.
@@ -37,6 +36,7 @@ Public Class frmBS10
     EnableButtons()
 
     If Not MAIN.ActiveWindow Is Me Then MAIN.ActiveWindow = Me
+    txtArtNr.Focus()
 
   End Sub
   Private Sub cbxErlML_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) _

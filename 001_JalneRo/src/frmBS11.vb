@@ -38,9 +38,9 @@ Public Class frmBS11
 
         UpdateMgeInfo()
         txtSn.Text = ""
-        txtSn.Focus()
 
         If MAIN.ActiveWindow IsNot Me Then MAIN.ActiveWindow = Me
+        txtSn.Focus()
 
     End Sub
 
@@ -49,8 +49,8 @@ Public Class frmBS11
     ''' are kept.
     ''' </summary>
     Friend Sub Proceed()
-        txtSn.Focus()
         If MAIN.ActiveWindow IsNot Me Then MAIN.ActiveWindow = Me
+        txtSn.Focus()
     End Sub
 
     Private Sub txtSn_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSn.GotFocus

@@ -34,11 +34,11 @@ Public Class frmBS11a
 
         EnableButtons()
 
-        txtAnzSN.Focus()
 
         ' Cleared here so a failed attempt's id is not reused for a new line.
         TransGuid = ""
         If MAIN.ActiveWindow IsNot Me Then MAIN.ActiveWindow = Me
+        txtAnzSN.Focus()
     End Sub
 #End Region
 

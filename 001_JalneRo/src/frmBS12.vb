@@ -39,10 +39,10 @@ Public Class frmBS12
             txtMenge.Text = ""
         End If
         txtLP.Text = ""
-        txtMenge.Focus()
         EnableButtons()
 
         If MAIN.ActiveWindow IsNot Me Then MAIN.ActiveWindow = Me
+        txtMenge.Focus()
     End Sub
 
 #End Region

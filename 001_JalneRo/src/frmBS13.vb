@@ -13,13 +13,13 @@ Public Class frmBS13
         ' A new start time is taken every time the screen is entered.
         PickStart = Now.ToString("yyyy-MM-dd HH:mm:ss")
         txtArtNr.Text = ""
-        txtArtNr.Focus()
         ' Covers the case where the article field was already empty, because then TextChanged does
         ' not fire.
         DisablePanel()
         If Not MAIN.ActiveWindow Is Me Then
             MAIN.ActiveWindow = Me
         End If
+        txtArtNr.Focus()
     End Sub
 
     Private Sub txtArtNr_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtArtNr.GotFocus

@@ -28,11 +28,11 @@ Public Class frmBS14
         lblMenge.Text = String.Format("{0} {1}", MAIN.FormatDecimal(Menge, True, "F0"), BME)
         txtZLO.Text = ""
         txtZLP.Text = ""
-        txtZLO.Focus()
 
         EnableButtons()
 
         If MAIN.ActiveWindow IsNot Me Then MAIN.ActiveWindow = Me
+        txtZLO.Focus()
 
     End Sub
 #End Region

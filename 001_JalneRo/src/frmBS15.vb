@@ -11,7 +11,6 @@ Public Class frmBS15
         '
         ' Set focus...
         '
-        txtLSNr.Focus()
         '
         ' Enable/Disable buttons...
         '
@@ -23,6 +22,7 @@ Public Class frmBS15
             ' Assigned only when another window is currently active.
             MAIN.ActiveWindow = Me
         End If
+        txtLSNr.Focus()
     End Sub
 
     ''' <summary>

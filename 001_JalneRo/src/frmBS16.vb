@@ -7,7 +7,6 @@ Public Class frmBS16
 
     Friend Sub Proceed(ByVal WithRefresh As Boolean)
         txtArtNr.Text = "" 'clear ArtNr-box
-        txtArtNr.Focus()
         If WithRefresh Then
             UpdateFilterString()
             RefreshSml()
@@ -23,6 +22,7 @@ Public Class frmBS16
         If Not MAIN.ActiveWindow Is Me Then
             MAIN.ActiveWindow = Me
         End If
+        txtArtNr.Focus()
     End Sub
 
     Private Sub cbxErlML_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbxErlML.CheckStateChanged

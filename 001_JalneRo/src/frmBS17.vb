@@ -44,13 +44,13 @@ Public Class frmBS17
         txtMenge.Text = ""
         txtLP.Text = ""
 
-        txtMenge.Focus()
 
         EnableButtons()
 
         If MAIN.ActiveWindow IsNot Me Then
             MAIN.ActiveWindow = Me
         End If
+        txtMenge.Focus()
 
     End Sub
 

@@ -4,9 +4,9 @@ Public Class frmBS18
     Friend Sub Proceed()
         ' Clearing the text fires TextChanged, which disables Next until a number is entered.
         txtAuf.Text = ""
-        txtAuf.Focus()
 
         If Not MAIN.ActiveWindow Is Me Then MAIN.ActiveWindow = Me
+        txtAuf.Focus()
     End Sub
 
     Private Sub txtRetNr1_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAuf.GotFocus

@@ -7,7 +7,6 @@ Public Class frmBS19
         ' This assumes KOFKopf holds at least one row.
         KopfRow = MAIN.Data.KOFKopf(0)
         txtArtNr.Text = ""
-        txtArtNr.Focus()
 
         If WithRefresh Then
             lblAuf.Text = KopfRow.AuftragsNr
@@ -23,6 +22,7 @@ Public Class frmBS19
         EnableButtons()
 
         If Not MAIN.ActiveWindow Is Me Then MAIN.ActiveWindow = Me
+        txtArtNr.Focus()
     End Sub
 
     ''' <summary>

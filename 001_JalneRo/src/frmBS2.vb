@@ -15,7 +15,6 @@ Partial Public Class frmBS2
 		KopfRow = MAIN.Data.ELKopf(0)
 
         txtArtNr.Text = ""
-        txtArtNr.Focus()
 
         ' Without refresh, the labels and list keep their previous content; only the selection is
         ' reset.
@@ -38,6 +37,7 @@ Partial Public Class frmBS2
 		EnableButtons()
 
         If MAIN.ActiveWindow IsNot Me Then MAIN.ActiveWindow = Me
+        txtArtNr.Focus()
     End Sub
 
     Private Sub cbxErlML_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbxErlML.CheckStateChanged

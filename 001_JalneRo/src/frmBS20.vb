@@ -15,12 +15,12 @@ Public Class frmBS20
             lblArtBez1.Text = PosRow.ArtikelBez1
             lblArtBez2.Text = PosRow.ArtikelBez2
             txtSn.Text = ""
-            txtSn.Focus()
             EnableButtons()
 
             If MAIN.ActiveWindow IsNot Me Then
                 MAIN.ActiveWindow = Me
             End If
+            txtSn.Focus()
         End If
       
     End Sub

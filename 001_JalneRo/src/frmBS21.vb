@@ -19,7 +19,6 @@ Public Class frmBS21
         Me.TransGuid = ""
 
         txtArtNr.Text = ""
-        txtArtNr.Focus()
 
         ' Without a refresh, the existing list and header labels are kept, but the selection still
         ' resets to the first item.
@@ -41,6 +40,7 @@ Public Class frmBS21
         If Not MAIN.ActiveWindow Is Me Then
             MAIN.ActiveWindow = Me
         End If
+        txtArtNr.Focus()
 
     End Sub
 

@@ -50,7 +50,6 @@ Partial Public Class frmBS22
         lblArtBez2.Text = MAIN.ReplaceAmpersand(PosRowKomp.ArtikelBez2)
         RefreshList()
         txtSn.Text = ""
-        txtSn.Focus()
         ' The text is empty here, so the next button starts disabled.
         EnableButtons()
 
@@ -58,6 +57,7 @@ Partial Public Class frmBS22
         If MAIN.ActiveWindow IsNot Me Then
             MAIN.ActiveWindow = Me
         End If
+        txtSn.Focus()
 
     End Sub
 

@@ -24,7 +24,6 @@ Public Class frmBS23
         txtZLO.Text = ""
         txtZLP.Text = ""
         cbxDefML.Checked = False
-        txtZLO.Focus()
 
         EnableButtons()
 
@@ -32,6 +31,7 @@ Public Class frmBS23
         If MAIN.ActiveWindow IsNot Me Then
             MAIN.ActiveWindow = Me
         End If
+        txtZLO.Focus()
 
     End Sub
 

@@ -3,8 +3,8 @@ Public Class frmBS24
     Friend Sub Proceed()
         ' Clearing fires TextChanged, which disables Next until a number is entered.
         txtAuf.Text = ""
-        txtAuf.Focus()
         If MAIN.ActiveWindow IsNot Me Then MAIN.ActiveWindow = Me
+        txtAuf.Focus()
     End Sub
 
     Private Sub txtRetNr1_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAuf.GotFocus

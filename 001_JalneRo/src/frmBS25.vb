@@ -30,7 +30,6 @@ Public Class frmBS25
         lblKunde.Text = KopfRow.Empfanger
         lblKundName.Text = KopfRow.Versandart
         txtArtNr.Text = ""
-        txtArtNr.Focus()
         ' Wenn Aufruf von BS24, dann neu einlesen
         If WithRefresh Then
             ' Daten neu holen
@@ -51,6 +50,7 @@ Public Class frmBS25
         If MAIN.ActiveWindow IsNot Me Then
             MAIN.ActiveWindow = Me
         End If
+        txtArtNr.Focus()
 
 
     End Sub

@@ -85,10 +85,10 @@ Public Class frmBS26
         'active mask and set focus
         '-------------------------
         Me.txtSn.Text = ""
-        Me.txtSn.Focus()
         If Not MAIN.ActiveWindow Is Me Then
             MAIN.ActiveWindow = Me
         End If
+        Me.txtSn.Focus()
 
     End Sub
 
@@ -101,10 +101,10 @@ Public Class frmBS26
     Friend Sub Proceed()
         ' Returning from a sub-window keeps the scanned list, the guid and the labels as they
         ' were.
-        Me.txtSn.Focus()
         If Not MAIN.ActiveWindow Is Me Then
             MAIN.ActiveWindow = Me
         End If
+        Me.txtSn.Focus()
     End Sub
 
 

@@ -43,6 +43,7 @@ Partial Class frmBS26a
         'cboPrinter
         '
         Me.cboPrinter.Font = New System.Drawing.Font("Tahoma", 11.0!, System.Drawing.FontStyle.Regular)
+        Me.cboPrinter.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboPrinter.Location = New System.Drawing.Point(3, 100)
         Me.cboPrinter.Name = "cboPrinter"
         Me.cboPrinter.Size = New System.Drawing.Size(228, 25)

@@ -35,13 +35,13 @@ Public Class frmBS26a
 
         EnableButtons()
 
-        txtAnzSN.Focus()
 
         ' Cleared here so a failed attempt's id is not reused for a new line.
         TransGuid = ""
         If ActiveWindow IsNot Me Then
             ActiveWindow = Me
         End If
+        txtAnzSN.Focus()
     End Sub
 #End Region
 

@@ -38,11 +38,11 @@ Public Class frmBS27
         lblBME.Text = PosRow.BME
 
         txtMenge.Text = ""
-        txtMenge.Focus()
 
         EnableButtons()
 
         If ActiveWindow IsNot Me Then ActiveWindow = Me
+        txtMenge.Focus()
 
     End Sub
 

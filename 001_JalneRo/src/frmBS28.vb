@@ -16,10 +16,10 @@ Public Class frmBS28
         InputPanel1.Enabled = True
         txtInvList.Text = ""
         txtLO.Text = ""
-        txtInvList.Focus()
         Me.EnableButtons()
         ' Sets the window only when it is not already active.
         If MAIN.ActiveWindow IsNot Me Then MAIN.ActiveWindow = Me
+        txtInvList.Focus()
     End Sub
 
     Private Sub txtInvList_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtInvList.GotFocus

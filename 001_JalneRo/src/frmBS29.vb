@@ -11,13 +11,13 @@ Public Class frmBS29
         ' Proceed runs.
         KopfRow = MAIN.Data.IVKopf(0)
         txtArtNr.Text = ""
-        txtArtNr.Focus()
         If WithRefresh Then
             RefreshSml()
         End If
         If smlPos.Items.Count > 0 Then smlPos.SelectedIndex = 0 Else smlPos.SelectedIndex = -1
         EnableButtons()
         If MAIN.ActiveWindow Is Me = False Then MAIN.ActiveWindow = Me
+        txtArtNr.Focus()
     End Sub
 
     ''' <summary>

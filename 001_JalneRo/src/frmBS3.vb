@@ -43,11 +43,11 @@ Public Class frmBS3
 #Region "Werte löschen/Button Buchen abwählen, etc."
         txtMenge.Text = ""
         txtLP.Text = ""
-        txtMenge.Focus()
         EnableButtons()
 #End Region
 
         If Not (ActiveWindow Is Me) Then ActiveWindow = Me
+        txtMenge.Focus()
     End Sub
 
     Friend Sub ProceedFromPrinting(ByVal Printed As Boolean, ByVal BookAfter As Boolean)

@@ -30,10 +30,10 @@ Public Class frmBS30
         lblBME.Text = PosRow.BME
         txtMenge.Text = ""
         txtLP.Text = ""
-        txtMenge.Focus()
         EnableButtons()
 
         If MAIN.ActiveWindow IsNot Me Then MAIN.ActiveWindow = Me
+        txtMenge.Focus()
 
     End Sub
 

@@ -10,8 +10,8 @@ Public Class frmBS31
         ' explicitly.
         txtSNEtt.Text = ""
         DisablePanel()
-        txtSNEtt.Focus()
         If Not MAIN.ActiveWindow Is Me Then MAIN.ActiveWindow = Me
+        txtSNEtt.Focus()
     End Sub
 
 #End Region

@@ -69,19 +69,19 @@ Public Class frmBS3a
         'Enable Buttons
         EnableButtons()
 
-        'Focus
-        If txtAnzSN.Enabled Then
-            txtAnzSN.Focus()
-        Else
-            txtAnzEtt.Focus()
-        End If
-
         'Transaction Guid
         TransGuid = ""
 
         'Active Window ?
         If MAIN.ActiveWindow IsNot Me Then
             MAIN.ActiveWindow = Me
+        End If
+
+        'Focus
+        If txtAnzSN.Enabled Then
+            txtAnzSN.Focus()
+        Else
+            txtAnzEtt.Focus()
         End If
 
     End Sub

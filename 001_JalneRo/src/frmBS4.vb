@@ -20,8 +20,8 @@ Public Class frmBS4
         UpdateTotalMenge()
         RefreshSml()
         If smlPos.Items.Count > 0 Then smlPos.SelectedIndex = 0
-        btnOKML.Focus()
         If MAIN.ActiveWindow IsNot Me Then MAIN.ActiveWindow = Me
+        btnOKML.Focus()
     End Sub
 
     ''' <summary>

@@ -8,8 +8,8 @@ Public Class frmBS5
     Friend Sub Proceed()
         ' Clearing fires TextChanged, which disables Next until a number is entered.
         txtRetNr1.Text = ""
-        txtRetNr1.Focus()
         If MAIN.ActiveWindow IsNot Me Then MAIN.ActiveWindow = Me
+        txtRetNr1.Focus()
     End Sub
 
     Private Sub txtRetNr1_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtRetNr1.GotFocus

@@ -11,7 +11,6 @@ Public Class frmBS6
     KopfRow = MAIN.Data.RETKopf(0)
 
     txtArtNr.Text = ""
-    txtArtNr.Focus()
 
     ' Without a refresh, the list keeps its old items and filter, and only the selection and input
     ' field are reset.
@@ -35,6 +34,7 @@ Public Class frmBS6
     EnableButtons()
 
     If Not MAIN.ActiveWindow Is Me Then MAIN.ActiveWindow = Me
+    txtArtNr.Focus()
 
   End Sub
   Private Sub cbxErlML_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) _

@@ -35,9 +35,9 @@ Public Class frmBS7
 
         UpdateMgeInfo()
         txtSn.Text = ""
-        txtSn.Focus()
 
         If MAIN.ActiveWindow IsNot Me Then MAIN.ActiveWindow = Me
+        txtSn.Focus()
 
     End Sub
 

@@ -38,11 +38,11 @@ Public Class frmBS8
         If dtSubPos.Count > 0 Then txtMenge.Text = dtSubPos.Count.ToString
         txtLP.Text = ""
         TransGuid = ""
-        txtMenge.Focus()
         EnableButtons()
 #End Region
 
         If MAIN.ActiveWindow IsNot Me Then MAIN.ActiveWindow = Me
+        txtMenge.Focus()
     End Sub
 
 #End Region

@@ -9,8 +9,8 @@ Public Class frmBS9
     Friend Sub Proceed()
         ' Clearing fires TextChanged, which disables Next until a number is entered.
         txtRepNr.Text = ""
-        txtRepNr.Focus()
         If MAIN.ActiveWindow IsNot Me Then MAIN.ActiveWindow = Me
+        txtRepNr.Focus()
     End Sub
 
 #Region "Control Events"

@@ -39,8 +39,8 @@ Public Class frmLogin
         Me.txtUser.Text = ""
         Me.txtPassword.Text = ""
         EnableButtons()
-        Me.txtUser.Focus()
         If Not MAIN.ActiveWindow Is Me Then MAIN.ActiveWindow = Me
+        Me.txtUser.Focus()
 
     End Sub
 

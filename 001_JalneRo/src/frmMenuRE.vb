@@ -7,10 +7,10 @@ Public Class frmMenuRE
         AddFocusHandlers()
         ' Runs after the handlers are attached, so the first choice is already bold when the
         ' screen opens.
-        btnRetML.Focus()
         If MAIN.ActiveWindow IsNot Me Then
             MAIN.ActiveWindow = Me
         End If
+        btnRetML.Focus()
     End Sub
     Private Sub btnBackML_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnBackML.Click
         MAIN.ActiveWindow = MAIN.frmMenu

@@ -7,6 +7,10 @@ Public Class frmMsgBox
 
     Public Function ShowDialog(ByVal _Caption As String, ByVal _text As String, ByVal _text2 As String, ByVal _btn As String, ByVal _btn2 As String, ByVal _btn3 As String, ByVal FocusedButton As Integer, ByVal ParamArray Args() As String) As Integer
 
+        ' Kept so ShowDialog can hand the active window back after closing. The form is shown before
+        ' its buttons are set, so that the chosen one can take the focus.
+        parentOfStatus = MAIN.Status.Parent
+        MAIN.ActiveWindow = Me
         ' _text2 must be an empty string rather than Nothing, since its Length is read. _text is a
         ' format string for Args, and a placeholder beyond Args throws.
         If _text2.Length > 0 Then
@@ -66,9 +70,6 @@ Public Class frmMsgBox
             End If
         End If
         Me.Text = _Caption
-        ' Kept so ShowDialog can hand the active window back after closing.
-        parentOfStatus = MAIN.Status.Parent
-        MAIN.ActiveWindow = Me
         ' A form already shown can't be shown modally on the desktop.
         Me.Hide()
         MyBase.ShowDialog()

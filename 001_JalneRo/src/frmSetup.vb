@@ -17,13 +17,13 @@ Public Class frmSetup
         ' Setting SelectedIndex runs cbxGroup_SelectedIndexChanged, which fills the list before
         ' the item count is checked below.
         If cbxGroup.Items.Count > 0 Then cbxGroup.SelectedIndex = 0
+        txtValue.Enabled = False
+        If Not ActiveWindow Is Me Then ActiveWindow = Me
         If lvwParameterML.Items.Count > 0 Then
             lvwParameterML.Focus()
         Else
             cbxGroup.Focus()
         End If
-        txtValue.Enabled = False
-        If Not ActiveWindow Is Me Then ActiveWindow = Me
     End Sub
 
     Private Sub cbxGroup_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbxGroup.SelectedIndexChanged

@@ -78,6 +78,7 @@ Partial Class frmStandort
         '
         'cbxStandort
         '
+        Me.cbxStandort.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cbxStandort.Location = New System.Drawing.Point(80, 37)
         Me.cbxStandort.Name = "cbxStandort"
         Me.cbxStandort.Size = New System.Drawing.Size(151, 22)

@@ -12,12 +12,12 @@ Public Class frmStandort
         cbxStandort.DataSource = oDv
         cbxStandort.DisplayMember = "Name"
         cbxStandort.ValueMember = "ID"
-        cbxStandort.Focus()
         ' Clears the selection after binding so no site is preselected and Next stays disabled
         ' until the user picks one.
         cbxStandort.SelectedIndex = -1
         EnableButtons()
         If Not ActiveWindow Is Me Then ActiveWindow = Me
+        cbxStandort.Focus()
     End Sub
 
     Private Sub cbxStandort_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbxStandort.SelectedIndexChanged

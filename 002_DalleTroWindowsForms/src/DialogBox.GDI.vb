@@ -209,6 +209,9 @@ Partial Public Class DialogBox
         Private MouseIsDown As Boolean = False
         Sub New()
             Me.BackColor = SystemColors.Control
+            ' No tab stop, so the shown dialog takes the focus itself and MyForm_GotFocus focuses the
+            ' default button.
+            Me.TabStop = False
         End Sub
         Private Sub Me_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
             With e.Graphics

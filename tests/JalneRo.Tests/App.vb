@@ -77,6 +77,24 @@ Public Module App
         Return Answering(action, button)(0).Replace(vbCrLf, " ")
     End Function
 
+    ''' <summary>
+    ''' The caption of the button that holds the focus once the one dialog an action opens is shown,
+    ''' as Enter would press it; the dialog is then answered with the button captioned as given.
+    ''' </summary>
+    Public Function FocusedAnswer(ByVal action As Action, ByVal button As String) As String
+        Dim pending As IAsyncResult = MAIN.frmLogin.BeginInvoke(action)
+        Dim dialog As Form = Nothing
+        WaitFor(Function()
+                    dialog = Ui(Function() OpenDialog())
+                    Return dialog IsNot Nothing
+                End Function)
+        Thread.Sleep(300)
+        Dim caption As String = Ui(Function() If(dialog.ActiveControl IsNot Nothing AndAlso dialog.ActiveControl.Focused, dialog.ActiveControl.Text, ""))
+        Ui(Sub() Click(Find(dialog, button)))
+        MAIN.frmLogin.EndInvoke(pending)
+        Return caption
+    End Function
+
     ''' <summary>The modal dialog that is open: DialogBox's form or frmMsgBox.</summary>
     Private Function OpenDialog() As Form
         For Each f As Form In Application.OpenForms

@@ -93,10 +93,13 @@ Public Class SessionTests
     <Fact>
     Public Sub LogOffAsksAndReturnsToTheLogin()
         App.Login("schulz", "schulz1")
-        Answering(Sub() Click(MAIN.frmMenu.btnLogoffML), "Nein")
+        ' "Nein" is the default button, so Enter keeps the session.
+        Assert.Equal("Nein", FocusedAnswer(Sub() Click(MAIN.frmMenu.btnLogoffML), "Nein"))
         Assert.Same(MAIN.frmMenu, MAIN.ActiveWindow)
         Answering(Sub() Click(MAIN.frmMenu.btnLogoffML), "Ja")
         Assert.Same(MAIN.frmLogin, MAIN.ActiveWindow)
+        Threading.Thread.Sleep(300)
+        Assert.True(Ui(Function() MAIN.frmLogin.txtUser.Focused), "the user field takes the first key")
     End Sub
 
     <Fact>

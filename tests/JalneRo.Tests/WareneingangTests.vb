@@ -72,6 +72,41 @@ Public Class WareneingangTests
         Assert.Equal({"", "", "offen"}, {kopf("Benutzer"), kopf("Lieferschein"), kopf("Status")})
     End Sub
 
+    ''' <summary>Tells, once the window manager has activated the shown form, whether the control holds the focus.</summary>
+    Private Shared Function HoldsFocus(ByVal control As Control) As Boolean
+        Threading.Thread.Sleep(300)
+        Return Ui(Function() control.Focused)
+    End Function
+
+    <Fact>
+    Public Sub EachShownScreenHoldsTheFocusOnTheFieldItsProceedNames()
+        OpenDelivery("01/00004713")
+        Assert.True(HoldsFocus(MAIN.frmBS2.txtArtNr))
+        ' Cancelled, the entry screen comes back with the order field focused, not the field left last.
+        Ui(Sub() Click(MAIN.frmBS2.btnExitML))
+        Assert.Same(MAIN.frmBS1, MAIN.ActiveWindow)
+        Assert.True(HoldsFocus(MAIN.frmBS1.txtBestNr1))
+        Assert.False(Ui(Function() MAIN.frmBS2.ContainsFocus))
+    End Sub
+
+    <Fact>
+    Public Sub AQuestionOpensWithTheFocusOnTheButtonItsCallerNames()
+        OpenDelivery("01/00004713")
+        Ui(Sub()
+               Scan(MAIN.frmBS2.txtArtNr, "600600")
+               MAIN.frmBS3.txtMenge.Text = "3"
+               MAIN.frmBS3.txtLP.Text = "D0404010"
+           End Sub)
+        ' Off the target quantity frmBS3 asks with "Nein" as the default, so Enter does not book.
+        Assert.Equal("Nein", FocusedAnswer(Sub() Click(MAIN.frmBS3.btnSaveML), "Nein"))
+        Assert.Same(MAIN.frmBS3, MAIN.ActiveWindow)
+        Assert.Equal("0", ServerRows("ELBestellPos", "RefIdPos", "WE000103-10")(0)("IstMenge"))
+        Ui(Sub()
+               Click(MAIN.frmBS3.btnBackML)
+               Click(MAIN.frmBS2.btnExitML)
+           End Sub)
+    End Sub
+
     <Fact>
     Public Sub DeliveryEntriesAreChecked()
         App.Login("meier", "meier1")
