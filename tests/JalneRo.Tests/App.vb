@@ -95,6 +95,12 @@ Public Module App
         Return caption
     End Function
 
+    ''' <summary>Tells, once the window manager has activated the shown form, whether the control holds the focus.</summary>
+    Public Function HoldsFocus(ByVal control As Control) As Boolean
+        Thread.Sleep(300)
+        Return Ui(Function() control.Focused)
+    End Function
+
     ''' <summary>The modal dialog that is open: DialogBox's form or frmMsgBox.</summary>
     Private Function OpenDialog() As Form
         For Each f As Form In Application.OpenForms

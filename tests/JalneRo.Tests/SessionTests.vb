@@ -98,8 +98,7 @@ Public Class SessionTests
         Assert.Same(MAIN.frmMenu, MAIN.ActiveWindow)
         Answering(Sub() Click(MAIN.frmMenu.btnLogoffML), "Ja")
         Assert.Same(MAIN.frmLogin, MAIN.ActiveWindow)
-        Threading.Thread.Sleep(300)
-        Assert.True(Ui(Function() MAIN.frmLogin.txtUser.Focused), "the user field takes the first key")
+        Assert.True(HoldsFocus(MAIN.frmLogin.txtUser), "the user field takes the first key")
     End Sub
 
     <Fact>

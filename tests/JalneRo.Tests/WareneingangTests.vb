@@ -72,12 +72,6 @@ Public Class WareneingangTests
         Assert.Equal({"", "", "offen"}, {kopf("Benutzer"), kopf("Lieferschein"), kopf("Status")})
     End Sub
 
-    ''' <summary>Tells, once the window manager has activated the shown form, whether the control holds the focus.</summary>
-    Private Shared Function HoldsFocus(ByVal control As Control) As Boolean
-        Threading.Thread.Sleep(300)
-        Return Ui(Function() control.Focused)
-    End Function
-
     <Fact>
     Public Sub EachShownScreenHoldsTheFocusOnTheFieldItsProceedNames()
         OpenDelivery("01/00004713")
