@@ -436,7 +436,7 @@ Public Class EAN128_Parser
                 ' Minimum 4 digits
                 mAI_310X_WEIGHT_KG = (Val(CodeString.Substring(4, 4)))
                 Offset = 9
-              Case Is < 7
+              Case Is < 8
                 RaiseEvent EAN128_Parsing_Error("AI310(X) hat falsches Format. Prüfen Sie den Code: " & ScannedString)
                 Return False
             End Select
@@ -479,7 +479,7 @@ Public Class EAN128_Parser
                 ' Minimum 4 digits
                 mAI_330X_WEIGHT_KG_Brutto = (Val(CodeString.Substring(4, 4)))
                 Offset = 9
-              Case Is < 7
+              Case Is < 8
                 RaiseEvent EAN128_Parsing_Error("AI330(X) hat falsches Format. Prüfen Sie den Code: " & ScannedString)
                 Return False
             End Select
