@@ -8,11 +8,11 @@ Partial Public Class ML
     Friend Shared m_xml As cXmlLanFile
     Friend Shared m_cont As New TxtContainer()
     ''' <summary>
-    ''' Greedy match up to the last ML; the lookahead also accepts zero digits, so it never narrows
-    ''' the match. For example, "lblNameML2" matches with the value "lblNameML", and that value is
+    ''' Matches names that end in ML, optionally followed by digits; the digits are left out of the
+    ''' match. For example, "lblNameML2" matches with the value "lblNameML", and that value is
     ''' the key used.
     ''' </summary>
-    Friend Shared rgeLanguageSupported As New Regex(".*ML(?=\d*)")
+    Friend Shared rgeLanguageSupported As New Regex(".*ML(?=\d*$)")
     Friend Shared alForms As New ArrayList
 
     Friend Shared m_TxtList As ArrayList
@@ -288,8 +288,9 @@ Partial Public Class ML
                 For Each MyCol As ColumnHeader In cListView.Columns
                     ' Columns are keyed by position: the second column of "lvItems" uses
                     ' "lvItemsColumn1". Their default is empty, so a missing column text is not
-                    ' written to the file.
-                    MyCol.Text = GetTxt(IIf(FormName Is Nothing, Control.Name, FormName), cListView.Name + "Column" + i.ToString(), "")
+                    ' written to the file, and the current caption is kept.
+                    Dim ColTxt As String = GetTxt(IIf(FormName Is Nothing, Control.Name, FormName), cListView.Name + "Column" + i.ToString(), "")
+                    If ColTxt <> "" Then MyCol.Text = ColTxt
                     i += 1
                 Next
                 cListView = Nothing
@@ -511,6 +512,7 @@ Friend Class cXmlLanFile
         End If
         ' write xml file
         oDa.Save(FileName)
+        WriteInfo = True
     End Function
 
     ''' <summary>
