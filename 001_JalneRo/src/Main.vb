@@ -615,22 +615,24 @@ Friend Class MAIN
     Friend Shared Sub Button2_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
         ' Rahmen klauen und von allen Seiten je eine Pixelreihe ab paddeln
         Dim btn As OpenNETCF.Windows.Forms.Button2 = CType(sender, OpenNETCF.Windows.Forms.Button2)
-        ' Ecke oben/links
-        e.Graphics.DrawLine(New Pen(btn.BorderColor), 0, 0, 1, 1)
-        e.Graphics.DrawLine(New Pen(btn.BackColor), 0, 0, 0, 1)
-        e.Graphics.DrawLine(New Pen(btn.BackColor), 0, 0, 1, 0)
-        ' Ecke oben/rechts
-        e.Graphics.DrawLine(New Pen(btn.BorderColor), btn.Width - 1, 0, btn.Width - 1 - 1, 1)
-        e.Graphics.DrawLine(New Pen(btn.BackColor), btn.Width - 1, 0, btn.Width - 1, 1)
-        e.Graphics.DrawLine(New Pen(btn.BackColor), btn.Width - 1, 0, btn.Width - 1 - 1, 0)
-        ' Ecke unten/rechts 
-        e.Graphics.DrawLine(New Pen(btn.BorderColor), btn.Width - 1, btn.Height - 1, btn.Width - 1 - 1, btn.Height - 1 - 1)
-        e.Graphics.DrawLine(New Pen(btn.BackColor), btn.Width - 1, btn.Height - 1, btn.Width - 1, btn.Height - 1 - 1)
-        e.Graphics.DrawLine(New Pen(btn.BackColor), btn.Width - 1, btn.Height - 1, btn.Width - 1 - 1, btn.Height - 1)
-        ' Ecke unten/Links 
-        e.Graphics.DrawLine(New Pen(btn.BorderColor), 0, btn.Height - 1, 1, btn.Height - 1 - 1)
-        e.Graphics.DrawLine(New Pen(btn.BackColor), 0, btn.Height - 1, 0, btn.Height - 1 - 1)
-        e.Graphics.DrawLine(New Pen(btn.BackColor), 0, btn.Height - 1, 1, btn.Height - 1)
+        Using borderPen As New Pen(btn.BorderColor), backPen As New Pen(btn.BackColor)
+            ' Ecke oben/links
+            e.Graphics.DrawLine(borderPen, 0, 0, 1, 1)
+            e.Graphics.DrawLine(backPen, 0, 0, 0, 1)
+            e.Graphics.DrawLine(backPen, 0, 0, 1, 0)
+            ' Ecke oben/rechts
+            e.Graphics.DrawLine(borderPen, btn.Width - 1, 0, btn.Width - 1 - 1, 1)
+            e.Graphics.DrawLine(backPen, btn.Width - 1, 0, btn.Width - 1, 1)
+            e.Graphics.DrawLine(backPen, btn.Width - 1, 0, btn.Width - 1 - 1, 0)
+            ' Ecke unten/rechts 
+            e.Graphics.DrawLine(borderPen, btn.Width - 1, btn.Height - 1, btn.Width - 1 - 1, btn.Height - 1 - 1)
+            e.Graphics.DrawLine(backPen, btn.Width - 1, btn.Height - 1, btn.Width - 1, btn.Height - 1 - 1)
+            e.Graphics.DrawLine(backPen, btn.Width - 1, btn.Height - 1, btn.Width - 1 - 1, btn.Height - 1)
+            ' Ecke unten/Links 
+            e.Graphics.DrawLine(borderPen, 0, btn.Height - 1, 1, btn.Height - 1 - 1)
+            e.Graphics.DrawLine(backPen, 0, btn.Height - 1, 0, btn.Height - 1 - 1)
+            e.Graphics.DrawLine(backPen, 0, btn.Height - 1, 1, btn.Height - 1)
+        End Using
     End Sub
 
     ''' <summary>
