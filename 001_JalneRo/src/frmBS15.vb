@@ -233,6 +233,8 @@ Public Class frmBS15
                             '
                             ' Error while merging CSV into dataset...
                             '
+                            MAIN.Data.KOKopf.RejectChanges()
+                            MAIN.Data.KOPos.RejectChanges()
                             LoadPos = False
                         Else
                             ' Changes are accepted only once both CSV parts have been merged.
