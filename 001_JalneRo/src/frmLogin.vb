@@ -132,7 +132,7 @@ Public Class frmLogin
             Case Chr(Keys.Enter)
                 ' Enter on an empty password is ignored. The login handler does not read its event
                 ' arguments, so Nothing is passed.
-                If Me.txtPassword.Text <> "" Then
+                If Me.txtPassword.Text <> "" AndAlso Me.btnLogin.Enabled Then
                     ' alle Inputkontrollen OK
                     btnLogin_Click(Me, Nothing)
                 Else
