@@ -110,9 +110,11 @@ Public Class frmMenu
         Else
             resp = MAIN.Scripter.ExecuteScript("BS00_GET_MENU_RIGHTS", True)
         End If
-        ' If the response can't be converted, the buttons keep whatever Enabled state they had
-        ' before.
+        ' If the response can't be converted, every button is disabled.
         If MAIN.ConvertCSV(resp, MAIN.Data.MenuRights) Is Nothing Then
+            For Each itm As OpenNETCF.Windows.Forms.Button2 In pnlMenuButtons.Controls
+                itm.Enabled = False
+            Next
             Exit Sub
         End If
         For Each itm As OpenNETCF.Windows.Forms.Button2 In pnlMenuButtons.Controls
