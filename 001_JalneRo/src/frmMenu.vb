@@ -39,14 +39,19 @@ Public Class frmMenu
     Private Sub Button_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim oSender As OpenNETCF.Windows.Forms.Button2 = TryCast(sender, OpenNETCF.Windows.Forms.Button2)
         If oSender IsNot Nothing Then
+            Dim oOldFont As Font = oSender.Font
             oSender.Font = New Font(oSender.Font.Name, oSender.Font.Size, FontStyle.Bold)
+            ' Each button has its own font from the designer, so the one replaced can be released.
+            oOldFont.Dispose()
         End If
     End Sub
 
     Private Sub Button_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim oSender As OpenNETCF.Windows.Forms.Button2 = TryCast(sender, OpenNETCF.Windows.Forms.Button2)
         If oSender IsNot Nothing Then
+            Dim oOldFont As Font = oSender.Font
             oSender.Font = New Font(oSender.Font.Name, oSender.Font.Size, FontStyle.Regular)
+            oOldFont.Dispose()
         End If
     End Sub
 

@@ -20,14 +20,19 @@ Public Class frmMenuRE
         ' Senders that are not a Button2 are ignored.
         Dim objButton As OpenNETCF.Windows.Forms.Button2 = TryCast(sender, OpenNETCF.Windows.Forms.Button2)
         If objButton IsNot Nothing Then
+            Dim objOldFont As System.Drawing.Font = objButton.Font
             objButton.Font = New System.Drawing.Font(objButton.Font.Name, objButton.Font.Size, FontStyle.Bold)
+            ' Each button has its own font from the designer, so the one replaced can be released.
+            objOldFont.Dispose()
         End If
     End Sub
 
     Private Sub Button_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim objButton As OpenNETCF.Windows.Forms.Button2 = TryCast(sender, OpenNETCF.Windows.Forms.Button2)
         If objButton IsNot Nothing Then
+            Dim objOldFont As System.Drawing.Font = objButton.Font
             objButton.Font = New System.Drawing.Font(objButton.Font.Name, objButton.Font.Size, FontStyle.Regular)
+            objOldFont.Dispose()
         End If
     End Sub
 
