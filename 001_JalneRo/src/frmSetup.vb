@@ -111,6 +111,8 @@ Public Class frmSetup
             ServerWatcher.IP = IP
             Scripter.URL = URL
         Catch ex As Exception
+            btnSaveML.Enabled = True
+            DalleTro.Windows.Forms.DialogBox.Show(ex.Message, DalleTro.Windows.Forms.DialogBox.Styles.Err, ML.GetTxt("Errors", "Caption", ""))
         End Try
     End Sub
 
