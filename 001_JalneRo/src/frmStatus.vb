@@ -47,8 +47,9 @@ Public Class frmStatus
                 lblIP.Text = NetAdapter.CurrentIpAddress
                 lblSSID.Text = NetAdapter.AssociatedAccessPoint
                 ' Maps decibels onto the bar's 0..50 range: -71 dB gives 29. Readings outside
-                ' -100..-50 fall outside that range.
-                prgRSSI.Value = NetAdapter.SignalStrengthInDecibels + 100
+                ' -100..-50 are held at the nearest end of that range.
+                prgRSSI.Value = Math.Min(prgRSSI.Maximum, Math.Max(prgRSSI.Minimum, _
+                        NetAdapter.SignalStrengthInDecibels + 100))
             End If
         Catch ex As Exception
             lblIP.Text = "Testing ..."

@@ -30,6 +30,8 @@ Namespace OpenNETCF.Windows.Forms
             End Set
         End Property
 
+        ''' <summary>The bar always starts at 0.</summary>
+        Public ReadOnly Property Minimum As Integer = 0
         Public Property Maximum As Integer = 100
         Public Property BarColor As Color = SystemColors.Highlight
 
