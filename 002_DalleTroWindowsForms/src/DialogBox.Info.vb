@@ -22,22 +22,22 @@ Partial Public Class DialogBox
         ' A call made while a dialog is showing returns None at once instead of opening a
         ' second dialog.
         If bIsDiplayed Then Return DialogResult.None Else bIsDiplayed = True
-        ' The form is created once and reused, so its handlers are attached only once.
-        If MyForm Is Nothing Then
-            MyForm = New Form
-            With MyForm
-                .FormBorderStyle = FormBorderStyle.None
-                .ControlBox = False
-                .WindowState = FormWindowState.Normal
-                .StartPosition = FormStartPosition.Manual 'else the desktop ignores the Location set below
-            End With
-            AddHandler MyForm.Paint, AddressOf MyForm_Paint
-            AddHandler MyForm.Activated, AddressOf MyForm_Activated
-            AddHandler MyForm.GotFocus, AddressOf MyForm_GotFocus
-            Graph = MyForm.CreateGraphics
-        End If
-
         For i As Integer = 1 To 2
+            ' The form is created once and reused, so its handlers are attached only once.
+            If MyForm Is Nothing Then
+                MyForm = New Form
+                With MyForm
+                    .FormBorderStyle = FormBorderStyle.None
+                    .ControlBox = False
+                    .WindowState = FormWindowState.Normal
+                    .StartPosition = FormStartPosition.Manual 'else the desktop ignores the Location set below
+                End With
+                AddHandler MyForm.Paint, AddressOf MyForm_Paint
+                AddHandler MyForm.Activated, AddressOf MyForm_Activated
+                AddHandler MyForm.GotFocus, AddressOf MyForm_GotFocus
+                Graph = MyForm.CreateGraphics
+            End If
+
             Try
                 iDefaultButton = DefaultButton
                 ' These locals shadow the shared fields. They are published further down only
@@ -65,8 +65,9 @@ Partial Public Class DialogBox
                 If areaP.TotalSize.Height > areaI.TotalSize.Height Then iIconHeight += areaP.TotalSize.Height - areaI.TotalSize.Height
 
                 sizeTotal.Width = iWidth
-                sizeTotal.Width = areaT.TotalSize.Width
-                ' The form width is taken from the areas after re-fitting.
+                If sizeTotal.Width < areaT.TotalSize.Width Then sizeTotal.Width = areaT.TotalSize.Width
+                ' The form is at least the computed width, so the custom control fits, and wider only
+                ' where an area still needs more after re-fitting.
                 If sizeTotal.Width < areaI.TotalSize.Width + areaP.TotalSize.Width Then
                     sizeTotal.Width = areaI.TotalSize.Width + areaP.TotalSize.Width
                 End If
@@ -113,11 +114,12 @@ Partial Public Class DialogBox
                 Return DialRes
 
             Catch oEx As ObjectDisposedException
-                ' Drops the cached form reference.
+                ' Drops the cached form reference, so the second pass creates a new form.
                 MyForm = Nothing
             End Try
         Next
 
+        bIsDiplayed = False
         Return DialogResult.None
     End Function
     ''' <summary>
@@ -146,8 +148,9 @@ Partial Public Class DialogBox
             Case Sounds.Warning : sSoundFileName = "Wrn.wav"
             Case Sounds.Xylophone : sSoundFileName = "Xylophone.wav"
         End Select
-        Dim Reader As New System.IO.BinaryReader(RetrieveStream(sSoundFileName))
-        Return Reader.ReadBytes(Reader.BaseStream.Length)
+        Using Reader As New System.IO.BinaryReader(RetrieveStream(sSoundFileName))
+            Return Reader.ReadBytes(Reader.BaseStream.Length)
+        End Using
     End Function
     ''' <summary>
     ''' The first pass counts the set flags. i starts at -1 because a VB array declaration gives
