@@ -695,7 +695,9 @@ Friend Class MAIN
         For Each fname As String In FileNames
             ' The resource name is the assembly name plus "." plus the file name. IconsField must
             ' have room for every file.
-            IconsField(index) = New Icon(a.GetManifestResourceStream(a.GetName().Name & "." & fname))
+            Using IconStream As IO.Stream = a.GetManifestResourceStream(a.GetName().Name & "." & fname)
+                IconsField(index) = New Icon(IconStream)
+            End Using
             index += 1
         Next
     End Sub

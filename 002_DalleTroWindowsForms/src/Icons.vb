@@ -144,8 +144,11 @@ Public Class IconStorage
       Case Icons.Windows
         FileName = "Windows.ico"
     End Select
+    If FileName = "" Then Return Nothing
     'Returns an icon.
-    Return New System.Drawing.Icon(RetrieveStream(FileName), Size, Size)
+    Using IconStream As IO.Stream = RetrieveStream(FileName)
+      Return New System.Drawing.Icon(IconStream, Size, Size)
+    End Using
   End Function
 
   ''' <summary>
