@@ -74,10 +74,11 @@ Public Class SoundStorage
         FileName = "Xylophone.wav"
     End Select
     'Gets sound data.
-    Dim reader As New BinaryReader(RetrieveStream((FileName)))
-    ' The whole wave image is read into one array because PlaySound is handed the bytes
-    ' themselves, not a file name.
-    Return reader.ReadBytes(CInt(reader.BaseStream.Length))
+    Using reader As New BinaryReader(RetrieveStream((FileName)))
+      ' The whole wave image is read into one array because PlaySound is handed the bytes
+      ' themselves, not a file name.
+      Return reader.ReadBytes(CInt(reader.BaseStream.Length))
+    End Using
   End Function
 
   ''' <summary>
@@ -114,6 +115,10 @@ Public Class SoundPlayer
 
 #Region "Methods"
 
+  ' Keeps the buffer of the sound last handed to PlaySound pinned while it may still be playing.
+  Private Shared PlayingHandle As GCHandle
+  Private Shared ReadOnly PlayingLock As New Object()
+
   ''' <summary>
   ''' Plays a sound from a given byte array.
   ''' </summary>
@@ -123,8 +128,16 @@ Public Class SoundPlayer
     If Sound Is Nothing Then Throw New System.NullReferenceException("Sound data cannot be of Null reference")
     Try
       ' Flags 5 are SND_ASYNC (1) plus SND_MEMORY (4). szSound holds the complete wave image, and
-      ' the call returns before playback ends.
-      WCE_PlaySoundBytes(Sound, IntPtr.Zero, 5)
+      ' the call returns before playback ends, so the array stays pinned until the next sound replaces it.
+      SyncLock PlayingLock
+        Dim handle As GCHandle = GCHandle.Alloc(Sound, GCHandleType.Pinned)
+        Try
+          WCE_PlaySoundBytes(Sound, IntPtr.Zero, 5)
+        Finally
+          If PlayingHandle.IsAllocated Then PlayingHandle.Free()
+          PlayingHandle = handle
+        End Try
+      End SyncLock
     Catch ex As Exception
     End Try
   End Sub
