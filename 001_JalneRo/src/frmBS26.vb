@@ -377,8 +377,8 @@ Public Class frmBS26
     Private Function Save() As Boolean
         Dim result As String
 
-        '#62435: Set ginguid
-        '-------------------
+        'Set TransGuid
+        '-------------
         If Me.TransGuid = "" Then Me.TransGuid = PocketGuid.StringGuid
 
         'change settings
@@ -401,8 +401,6 @@ Public Class frmBS26
         '---------------
         result = MAIN.Scripter.ExecuteScript("BS26_VE_SET_POS", New String() {Me.KopfRow.RefIdKopf, PosRow.RefIdPos, CSV, Me.TransGuid}, "|", True).Trim
 
-        '#62435: 
-        '-------
         If result = "ERROR" Then Return False
 
         ' The guid is cleared only after a successful booking. After "ERROR" it is kept, so a
