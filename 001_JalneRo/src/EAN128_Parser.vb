@@ -415,7 +415,7 @@ Public Class EAN128_Parser
           Try
             ' This is the first terminator anywhere in the rest. An index above 9 belongs to a
             ' later field, so the full 6 digits are taken.
-            Pos = CInt(CodeString.IndexOf(TERMINATOR))
+            Pos = CodeString.IndexOf(TERMINATOR)
 
             Select Case Pos
               Case Is = -1
@@ -460,7 +460,7 @@ Public Class EAN128_Parser
           Dim Pos As Integer
           Dim Offset As Integer
           Try
-            Pos = CInt(CodeString.IndexOf(TERMINATOR))
+            Pos = CodeString.IndexOf(TERMINATOR)
 
             Select Case Pos
               Case Is = -1

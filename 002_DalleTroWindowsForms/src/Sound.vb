@@ -74,7 +74,7 @@ Public Class SoundStorage
         FileName = "Xylophone.wav"
     End Select
     'Gets sound data.
-    Using reader As New BinaryReader(RetrieveStream((FileName)))
+    Using reader As New BinaryReader(RetrieveStream(FileName))
       ' The whole wave image is read into one array because PlaySound is handed the bytes
       ' themselves, not a file name.
       Return reader.ReadBytes(CInt(reader.BaseStream.Length))
