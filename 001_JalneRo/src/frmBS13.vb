@@ -43,7 +43,7 @@ Public Class frmBS13
     End Sub
 
     Private Sub txtArtNr_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtArtNr.KeyPress
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
             e.Handled = True
             Dim ArtikelEtikettData As Generic.Dictionary(Of String, String) = Nothing
             Dim _ArtNr As String = txtArtNr.Text
@@ -89,7 +89,7 @@ Public Class frmBS13
     End Sub
 
     Private Sub txtQLO_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtQLO.KeyPress
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
             e.Handled = True
             txtQLP.Focus()
         End If
@@ -114,7 +114,7 @@ Public Class frmBS13
     End Sub
 
     Private Sub txtQLP_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtQLP.KeyPress
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
             e.Handled = True
             txtMenge.Focus()
         End If
@@ -136,7 +136,7 @@ Public Class frmBS13
     End Sub
 
     Private Sub txtMenge_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtMenge.KeyPress
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
             e.Handled = True
             MengeCheck()
         End If

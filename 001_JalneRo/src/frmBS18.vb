@@ -23,7 +23,7 @@ Public Class frmBS18
 
     Private Sub txtAuf_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtAuf.KeyPress
         ' Enter submits only while Next is enabled, so an empty number is never sent.
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
             If btnNextML.Enabled Then
                 e.Handled = True
                 btnNextML_Click(Nothing, Nothing)

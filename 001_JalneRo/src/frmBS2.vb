@@ -70,7 +70,7 @@ Partial Public Class frmBS2
         Dim dictEANCODE As Dictionary(Of String, String)
 
 		' Enter finishes a scan or typed entry; other keys are handled by the text box as usual.
-		If e.KeyChar = Chr(13) Then
+		If e.KeyChar = Chr(Keys.Enter) Then
 			e.Handled = True
 
             '18.07.2008 START

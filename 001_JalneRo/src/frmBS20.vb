@@ -35,7 +35,7 @@ Public Class frmBS20
 
     Private Sub txtSn_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtSn.KeyPress
         ' Enter only acts while Next is enabled, that is, when the box is not empty.
-        If e.KeyChar = Chr(13) AndAlso btnNextML.Enabled Then
+        If e.KeyChar = Chr(Keys.Enter) AndAlso btnNextML.Enabled Then
             e.Handled = True
 
             Dim ean As String = txtSn.Text

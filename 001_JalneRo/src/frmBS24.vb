@@ -17,7 +17,7 @@ Public Class frmBS24
 
     Private Sub txtAuf_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtAuf.KeyPress
         ' Enter acts like Next only when Next is enabled, which needs a non-empty order number.
-        If e.KeyChar = Microsoft.VisualBasic.ChrW(13) Then
+        If e.KeyChar = Microsoft.VisualBasic.ChrW(Keys.Enter) Then
             If btnNextML.Enabled Then
                 e.Handled = True
                 btnNextML_Click(Nothing, Nothing)

@@ -87,7 +87,7 @@ Public Class frmBS25
     End Sub
 
     Private Sub txtArtNr_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtArtNr.KeyPress
-        If (Asc(e.KeyChar) = 13) Then
+        If (Asc(e.KeyChar) = Keys.Enter) Then
             e.Handled = True
             ' Enter bestaetigen
             ' Wenn keine ArtNr im Feld, aber eine Pos in der Liste selektiert ist, dann wie BS26-Weiter(-Button) behandeln.... 

@@ -136,7 +136,7 @@ Public Class frmBS26
 
         'check keypress 'ENTER'
         '----------------------
-        If Not e.KeyChar = Chr(13) Then Exit Sub
+        If Not e.KeyChar = Chr(Keys.Enter) Then Exit Sub
         ' Marking Enter as handled keeps the key from reaching the text box as input.
         e.Handled = True
 

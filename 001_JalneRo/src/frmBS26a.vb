@@ -63,7 +63,7 @@ Public Class frmBS26a
     End Sub
 
     Private Sub txtAnzSN_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtAnzSN.KeyPress
-        If e.KeyChar = Microsoft.VisualBasic.ChrW(13) Then
+        If e.KeyChar = Microsoft.VisualBasic.ChrW(Keys.Enter) Then
             e.Handled = True
             txtAnzEtt.Focus()
         End If
@@ -85,7 +85,7 @@ Public Class frmBS26a
     End Sub
 
     Private Sub txtAnzEtt_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtAnzEtt.KeyPress
-        If e.KeyChar = Microsoft.VisualBasic.ChrW(13) Then
+        If e.KeyChar = Microsoft.VisualBasic.ChrW(Keys.Enter) Then
             e.Handled = True
             cboPrinter.Focus()
         End If

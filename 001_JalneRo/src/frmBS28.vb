@@ -36,7 +36,7 @@ Public Class frmBS28
     End Sub
     Private Sub txtInvList_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtInvList.KeyPress
         ' Enter in the list field moves on to the location instead of submitting.
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
             e.Handled = True
             txtLO.Focus()
         End If
@@ -55,7 +55,7 @@ Public Class frmBS28
     End Sub
     Private Sub txtLO_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtLO.KeyPress
         ' Enter submits only while the button is enabled, which requires both fields to be filled.
-        If e.KeyChar = Chr(13) AndAlso btnNextML.Enabled = True Then
+        If e.KeyChar = Chr(Keys.Enter) AndAlso btnNextML.Enabled = True Then
             e.Handled = True
             btnNextML_Click(Nothing, Nothing)
         End If

@@ -50,7 +50,7 @@ Public Class frmBS30
         End If
     End Sub
     Private Sub txtMenge_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtMenge.KeyPress
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
             e.Handled = True
             If MengeCheck() Then txtLP.Focus()
         End If
