@@ -4,7 +4,7 @@
 set -euo pipefail
 cd "$(dirname "$0")"
 dotnet build JalneRo.slnx -nologo -v q -clp:ErrorsOnly
-app=001_JalneRo/src/bin/Debug/net48
+app=JalneRo/bin/Debug/net48
 # The loader's folder beside the program folder, laid out from its stand-in.
 mkdir -p "$app/../BrasaVio"
 cp stubs/BrasaVio/BrasaVio.Configuration.xml "$app/../BrasaVio/"

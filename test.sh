@@ -1,5 +1,5 @@
 #!/usr/bin/env bash
-# Builds every part (002, stubs/, 001, tests/) and runs all tests under Mono inside Xvfb, with a small
+# Builds every part (DalleTro.Windows.Forms, stubs/, JalneRo, tests/) and runs all tests under Mono inside Xvfb, with a small
 # window manager that activates the forms as the device does.
 set -euo pipefail
 cd "$(dirname "$0")"
