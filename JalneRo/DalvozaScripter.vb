@@ -249,16 +249,16 @@ Friend Class DalvozaScripter
                             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
                         Case Else
                             If ErrorSensitive Then
-                                Dim tmpI As Integer = 0
-                                ' Code 4712 passes 1 instead of 0 as the last DialogBox argument.
-                                If Parts(0) = "4712" Then tmpI = 1
+                                Dim iDefaultButton As Integer = 0
+                                ' Code 4712 makes the second button (Cancel) the default instead of the first (Retry).
+                                If Parts(0) = "4712" Then iDefaultButton = 1
                                 System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
 
                                 arrLines = Parts(1).Split("^")
                                 If arrLines.Length = 3 Then
-                                    dlgresult = DialogBox.Show(ML.GetTxt(arrLines(0), arrLines(1), arrLines(2)), DialogBox.BtnCombination.RetryCancel, DalleTro.Windows.Forms.Icons.Critical, Sounds.Err, Parts(0), tmpI)
+                                    dlgresult = DialogBox.Show(ML.GetTxt(arrLines(0), arrLines(1), arrLines(2)), DialogBox.BtnCombination.RetryCancel, DalleTro.Windows.Forms.Icons.Critical, Sounds.Err, Parts(0), iDefaultButton)
                                 Else
-                                    dlgresult = DialogBox.Show(Parts(1), DialogBox.BtnCombination.RetryCancel, DalleTro.Windows.Forms.Icons.Critical, Sounds.Err, Parts(0), tmpI)
+                                    dlgresult = DialogBox.Show(Parts(1), DialogBox.BtnCombination.RetryCancel, DalleTro.Windows.Forms.Icons.Critical, Sounds.Err, Parts(0), iDefaultButton)
                                 End If
 
                                 If dlgresult = DialogResult.Retry Then
