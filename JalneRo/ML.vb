@@ -508,7 +508,6 @@ Friend Class cXmlLanFile
                 Case Else
                     Return False
             End Select
-            WriteInfo = True
         End If
         ' write xml file
         oDa.Save(FileName)
