@@ -357,8 +357,9 @@ Friend Class cXmlLanFile
                 fileIO = True
             Catch ex As Exception
                 ' Only Err.Number 53 (file not found) or 5 create a new file holding an empty
-                ' root. Any other failure leaves the document empty, and nothing is added.
-                If Err.Number = 53 Or Err.Number = 5 Then
+                ' root, and only where no file stands. Any other failure, or a malformed file,
+                ' leaves the document empty, and nothing is added.
+                If (Err.Number = 53 Or Err.Number = 5) And Not IO.File.Exists(Pfad) Then
                     oXMLDoc.LoadXml("<language></language>")
                     oXMLDoc.Save(Pfad)
                 End If
@@ -406,7 +407,7 @@ Friend Class cXmlLanFile
             oDa.Load(strPfad)
             fileIO = True
         Catch Ex As Exception
-            If Err.Number = 53 Or Err.Number = 5 Then
+            If (Err.Number = 53 Or Err.Number = 5) And Not IO.File.Exists(strPfad) Then
                 oDa.LoadXml("<language></language>")
                 oDa.Save(strPfad)
             End If
@@ -461,7 +462,7 @@ Friend Class cXmlLanFile
         Try
             oDa.Load(FileName)
         Catch Ex As Exception
-            If Err.Number = 53 Or Err.Number = 5 Then
+            If (Err.Number = 53 Or Err.Number = 5) And Not IO.File.Exists(FileName) Then
                 oDa.LoadXml("<language></language>")
                 oDa.Save(FileName)
             End If

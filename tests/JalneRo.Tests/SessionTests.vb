@@ -57,8 +57,14 @@ Public Class SessionTests
             Assert.Equal("Vorgabe", Ui(Function() ML.GetTxt("Tests", "Missing", "Vorgabe")))
             doc.Load(ML.FileName)
             Assert.Equal("Vorgabe", doc.SelectSingleNode("language/Tests/Missing").InnerText)
+            ' A malformed file, loaded and written to, keeps what it holds.
+            IO.File.WriteAllText(ML.FileName, "<language><Questions>")
+            Ui(Sub() ML.FileName = ML.FileName)
+            Ui(Function() ML.GetTxt("Tests", "Other", "Vorgabe"))
+            Assert.Equal("<language><Questions>", IO.File.ReadAllText(ML.FileName))
         Finally
             IO.File.WriteAllBytes(ML.FileName, saved)
+            Ui(Sub() ML.FileName = ML.FileName)
         End Try
     End Sub
 
