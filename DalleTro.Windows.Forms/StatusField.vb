@@ -89,7 +89,7 @@ Public Class StatusField
       ' Panels is still Nothing when the constructor sets Font, since ItemsX is created later.
       If Not Panels Is Nothing Then
         For Each item As StatusPanel In Panels
-          ' This restores the full text only; it is not shortened to fit the new font here.
+          ' The full text is shortened again to fit the new font.
           item.ReAccureText()
         Next
       End If
@@ -294,6 +294,7 @@ Public Class StatusPanelsCollection
   Public Sub Remove(ByVal Item As StatusPanel)
     MyBase.List.Remove(Item)
     Item.Parent = Nothing
+    If Not Item.Progress Is Nothing Then Item.Progress.Parent = Nothing
     ReAllign(Nothing)
     Parent.Refresh()
   End Sub
@@ -318,7 +319,8 @@ Public Class StatusPanelsCollection
       Return MyBase.List.Item(Index)
     End Get
     Set(ByVal value As StatusPanel)
-      MyBase.List.Item(Index) = value
+      Remove(MyBase.List.Item(Index))
+      Insert(Index, value)
     End Set
   End Property
 
@@ -337,7 +339,7 @@ Public Class StatusPanelsCollection
       Dim c As Integer = 0
       Do
         If CType(Me.List.Item(c), StatusPanel).Name = Name Then
-          Me.List.Item(c) = value
+          Me.Item(c) = value
           Exit Property
         End If
         c += 1
@@ -709,6 +711,7 @@ Public Class StatusPanel
       Case StatusPanelType.ProgressBar
         Progress.Value = 0
       Case StatusPanelType.Text
+        OriginalText = DefaultText
         TextX = DefaultText
       Case StatusPanelType.TextAndIcon
         ' OriginalText is reset too, so a later ReAccureText does not bring back the timed text.
@@ -720,8 +723,8 @@ Public Class StatusPanel
   End Sub
 
   Friend Sub ReAccureText()
-    ' Puts back the untruncated text without shortening it again.
-    If PanelType = StatusPanelType.Text Or PanelType = StatusPanelType.TextAndIcon Then TextX = OriginalText
+    ' Puts back the untruncated text, shortened again to fit the current width.
+    If PanelType = StatusPanelType.Text Or PanelType = StatusPanelType.TextAndIcon Then TextX = AccureText(OriginalText)
   End Sub
 
 #End Region

@@ -41,6 +41,62 @@ Public Class DialogBoxTests
         Assert.True(Inked(shot, 213, 219), "connection icon")
     End Sub
 
+    ''' <summary>The bar moves into each screen; a text too long for its panel stays shortened.</summary>
+    <Fact>
+    Public Sub ALongStatusTextStaysShortenedWhenTheBarMovesToTheNextScreen()
+        App.Login("meier", "meier1")
+        Dim text As New String("W"c, 40)
+        Ui(Sub()
+               MAIN.pText.Text(-1) = text
+               Click(MAIN.frmMenu.btnSettingsML)
+           End Sub)
+        Dim shown As String = MAIN.pText.Text
+        Ui(Sub() MAIN.pText.Text(-1) = MAIN.pText.DefaultText)
+        Assert.NotSame(MAIN.frmMenu, MAIN.ActiveWindow)
+        Assert.EndsWith("...", shown)
+    End Sub
+
+    ''' <summary>A replaced or removed panel leaves nothing in the bar, and a timed text stays gone.</summary>
+    <Fact>
+    Public Sub PanelsReplacedRemovedOrTimedOutLeaveNothingBehind()
+        App.Start()
+        Dim form As Form = Nothing, field As StatusField = Nothing
+        Dim timed As New StatusPanel(StatusPanelType.Text, "Timed")
+        Dim shortened As New StatusPanel(StatusPanelType.Text, "Long")
+        Dim controls As Integer() = Ui(Function()
+                                           form = New Form With {.Width = 240, .Height = 100}
+                                           field = New StatusField
+                                           field.Parent = form
+                                           form.Show()
+                                           Dim counts As New List(Of Integer)
+                                           For Each replace As Boolean In {False, True}
+                                               Dim bar As New StatusPanel(StatusPanelType.ProgressBar, "Bar")
+                                               field.Panels.Add(bar)
+                                               field.Refresh()
+                                               counts.Add(field.Controls.Count)
+                                               If replace Then field.Panels(0) = shortened Else field.Panels.Remove(bar)
+                                               counts.Add(field.Controls.Count)
+                                           Next
+                                           shortened.Width = 50
+                                           shortened.Text(-1) = New String("W"c, 40)
+                                           timed.Width = 60
+                                           timed.DefaultText = "Fertig"
+                                           field.Panels.Add(timed)
+                                           timed.Text(1) = "Bitte warten"
+                                           Return counts.ToArray()
+                                       End Function)
+        WaitFor(Function() Ui(Function() timed.Text) = "Fertig", 5)
+        Dim texts As String() = Ui(Function()
+                                       form.Width = 200
+                                       Dim shown As String() = {shortened.Text, timed.Text}
+                                       form.Close()
+                                       Return shown
+                                   End Function)
+        Assert.Equal({1, 0, 1, 0}, controls)
+        Assert.EndsWith("...", texts(0))
+        Assert.Equal("Fertig", texts(1))
+    End Sub
+
     Private Shared Function Inked(ByVal shot As Bitmap, ByVal fromX As Integer, ByVal toX As Integer) As Boolean
         For x As Integer = fromX To toX
             For y As Integer = 3 To 17
