@@ -60,12 +60,12 @@ Public Class DialogBoxTests
     <Fact>
     Public Sub PanelsReplacedRemovedOrTimedOutLeaveNothingBehind()
         App.Start()
-        Dim form As Form = Nothing, field As StatusField = Nothing
+        Dim form As Form = Nothing
         Dim timed As New StatusPanel(StatusPanelType.Text, "Timed")
         Dim shortened As New StatusPanel(StatusPanelType.Text, "Long")
         Dim controls As Integer() = Ui(Function()
                                            form = New Form With {.Width = 240, .Height = 100}
-                                           field = New StatusField
+                                           Dim field As New StatusField
                                            field.Parent = form
                                            form.Show()
                                            Dim counts As New List(Of Integer)
